@@ -1,10 +1,10 @@
 Imports System.Data.SqlClient
 Imports System.Net.Http
 Imports System.Runtime.CompilerServices
-Imports cspModCommon
-Imports cspModCommon.CsUtil.Helpers
-Imports cspModComRecord.CommonConst.Script.General
-Imports cspModComRecord.CommonConst.Script.Rec
+Imports pelnodexModCommon
+Imports pelnodexModCommon.CsUtil.Helpers
+Imports pelnodexModComRecord.CommonConst.Script.General
+Imports pelnodexModComRecord.CommonConst.Script.Rec
 Imports ConvenientLib.AddressSearchAPI
 Imports ConvenientLib.AddressSearchAPI.Models
 Imports MySql.Data.MySqlClient

@@ -1,6 +1,6 @@
 Imports ConvenientLib.Common.Sqls
-Imports cspModCommon
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
 Imports MySql.Data.MySqlClient
 Public Class BhRepository
     ''' <summary>

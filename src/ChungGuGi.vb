@@ -1,5 +1,5 @@
 Imports MySql.Data.MySqlClient
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 ''' <summary>
 ''' 청구 환자데이터
 ''' </summary>

@@ -1,5 +1,5 @@
 Imports ConvenientLib.Common.Sqls
-Imports cspModCommon
+Imports pelnodexModCommon
 
 Public Class ClassificationPatient
     Public Property Chart As String

@@ -1,6 +1,6 @@
-Imports cspModCommon
-Imports cspModComSpread
-Imports cspModComRecord
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
+Imports pelnodexModComRecord
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports FarPoint.Win.Spread

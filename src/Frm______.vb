@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports torneNor.Controller
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
 

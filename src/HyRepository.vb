@@ -1,5 +1,5 @@
-Imports cspModCommon
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
 Imports MySql.Data.MySqlClient
 Public Class HyRepository
     ''' <summary>

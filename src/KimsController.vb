@@ -1,6 +1,6 @@
 Imports CefSharp
 Imports CefSharp.WinForms
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Public Class KimsController
     Private ReadOnly view As FrmKims
     Private _chrome As ChromiumWebBrowser

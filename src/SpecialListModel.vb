@@ -1,5 +1,5 @@
 Imports ConvenientLib.Common.Sqls
-Imports cspModCommon
+Imports pelnodexModCommon
 Public Class SpecialListModel
     Public Property Chart As String
     Public Property SuName As String

@@ -1,5 +1,5 @@
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 ''' <summary>
 ''' Holds the last search result unfiltered so the code filter can be changed without querying

@@ -1,6 +1,6 @@
-Imports cspModCommon
+Imports pelnodexModCommon
 Imports ConvenientLib.Common.Sqls
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Public Class SpecialListRepository
     Private ReadOnly _saup As String
     Private ReadOnly Property Hanbang As String

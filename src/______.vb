@@ -1,9 +1,9 @@
-Imports cspCalculateStructure.modCalculate
-Imports cspControls.WebAPI
-Imports cspModCommon.modCommon
-Imports cspModComRecord.modComRecord
-Imports cspModComSpread.modComSpread
-Imports cspVarSetup
+Imports pelnodexCalculateStructure.modCalculate
+Imports pelnodexControls.WebAPI
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComRecord.modComRecord
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexVarSetup
 Imports System.ComponentModel.Design
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread
@@ -303,7 +303,7 @@ Public Class frm인적사항조회
 
         End Select
 
-        ds = cspModCommon.modCommon.My_SELECT(myCon, sql, WSREC.DBDir)
+        ds = pelnodexModCommon.modCommon.My_SELECT(myCon, sql, WSREC.DBDir)
 
         With ds
             If .Rows.Count = 0 Then

@@ -40,7 +40,7 @@ Partial Class frmHyulAdd
         Me.sprHy_복합 = New FarPoint.Win.Spread.SheetView()
         Me.sprHy_단일 = New FarPoint.Win.Spread.SheetView()
         Me.sprHy_분류별 = New FarPoint.Win.Spread.SheetView()
-        Me.UserFlyOutPanel1 = New cspControls.UserFlyOutPanel()
+        Me.UserFlyOutPanel1 = New pelnodexControls.UserFlyOutPanel()
         Me.cmbSearchShow = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -813,7 +813,7 @@ Partial Class frmHyulAdd
     Friend WithEvents sprHy_복합 As FarPoint.Win.Spread.SheetView
     Friend WithEvents sprHy_단일 As FarPoint.Win.Spread.SheetView
     Friend WithEvents sprHy_분류별 As FarPoint.Win.Spread.SheetView
-    Friend WithEvents UserFlyOutPanel1 As cspControls.UserFlyOutPanel
+    Friend WithEvents UserFlyOutPanel1 As pelnodexControls.UserFlyOutPanel
     Friend WithEvents cmbSearchShow As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents Label2 As Label
     Friend WithEvents Label1 As Label

@@ -1,6 +1,6 @@
-Imports cspModCommon
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 Imports FarPoint.Win.Spread
 
 Public Class frmHyulAdd

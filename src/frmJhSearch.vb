@@ -1,5 +1,5 @@
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 Imports FarPoint.Win.Spread
 ''' <summary>
 ''' Pop-up lookup. The caller reads RECODE and REMYUNG after the form closes, and both are empty

@@ -68,7 +68,7 @@ Public Class frmMRDicSeek
                 ' any fraction before formatting.
                 findStr = Format(Val(findStr), "0000000000")
             End If
-            cspModComSpread.modComSpread.SpreadSeek(sprMRDic, kinds, findStr, False, False)
+            pelnodexModComSpread.modComSpread.SpreadSeek(sprMRDic, kinds, findStr, False, False)
         End If
     End Sub
 End Class

@@ -1,10 +1,10 @@
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Public Class frmPromiseSearch
     Public SoTrue As Boolean
     Public RECODE As String
-    Public so As cspModCommon.SoModel
+    Public so As pelnodexModCommon.SoModel
 
     Public Sub New()
 
@@ -66,7 +66,7 @@ Public Class frmPromiseSearch
             .RowCount = myDt.Rows.Count
 
             For Each myRow As DataRow In myDt.Rows
-                Dim _so As New cspModCommon.SoModel
+                Dim _so As New pelnodexModCommon.SoModel
                 _so.code = Trim(myRow("code") & "")
                 _so.name = Trim(myRow("name") & "")
                 _so.myung = Trim(myRow("myung") & "")

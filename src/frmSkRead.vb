@@ -1,5 +1,5 @@
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Public Class frmSkRead
     ''' <summary>

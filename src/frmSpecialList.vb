@@ -1,6 +1,6 @@
-Imports cspModCommon
-Imports cspModComRecord
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComRecord
+Imports pelnodexModComSpread
 Imports FarPoint.Win.Spread
 Imports DevExpressLib.SimpleButtonL
 Imports DevExpressLib.ComboBoxEditL.Extensions

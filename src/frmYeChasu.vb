@@ -1,5 +1,5 @@
 Imports DevComponents.DotNetBar
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 
 Public Class frmYeChasu
     Friend ybChasu As String = ""

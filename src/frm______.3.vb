@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 Imports DevComponents.DotNetBar
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Public Class frm제약회사조회
     Public YH_Index As Integer

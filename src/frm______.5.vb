@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports DevComponents.DotNetBar
 
 Public Class frm상병기호조회

@@ -1,8 +1,0 @@
-Public Enum AddressSearchKind
-    지번
-    도로명
-    ''' <summary>
-    ''' Values follow declaration order, 0 to 2; reordering renumbers them.
-    ''' </summary>
-    API
-End Enum

@@ -1,0 +1,1 @@
+' Stand-ins for DevComponents DotNetBar, DevExpress, CefSharp and the maker's DevExpressLib, which can't be had here.
