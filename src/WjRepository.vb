@@ -218,7 +218,7 @@ WHERE 1=1 "
         AddSortQuery(query)
         AddLimitQuery(query)
 
-        Using reader = My_Reader(myCon, query, WSREC.DBDir)
+        Using reader = MyReader(myCon, query, WSREC.DBDir)
 
             While reader.Read
 

@@ -79,7 +79,7 @@ AND gi_weibgu = '{2}'"
 
         ' Ym is read as the year in its first four characters and the month in characters five and
         ' six.
-        Dim year As String = Left(Ym, 4)
+        Dim year As String = Strings.Left(Ym, 4)
         Dim month As String = Mid(Ym, 5, 2)
         Me.pnlTitle.Text = String.Format("{0}년 {1}월 {2} {3}청구환자 리스트",
                                          year,
