@@ -47,14 +47,13 @@ Public Class frmChamgoAdd
             Case Else : Me.Text = "참고"
         End Select
         lblItem.Text = $"{ysCode} {ysMyung}"
-        lblPatient.Text = $"{modCommon.wjSunameSeek(Chart)}({Chart})  {modCommon.sFormat(Ymd, "0000-00-00")}  {If(Weibgu = "1", "입원", "외래")}"
-
         _spCode = spCode & ""
         _codeText = Trim(spChamgo & "")
         txtChamgo.Text = _codeText
 
         Dim dt As New DataTable
         Try
+            lblPatient.Text = $"{modCommon.wjSunameSeek(Chart)}({Chart})  {modCommon.sFormat(Ymd, "0000-00-00")}  {If(Weibgu = "1", "입원", "외래")}"
             modCommon.TableCreate(myCon, "", WSREC.DBDir, "so")
             Dim sql As String = "SELECT so_code, so_name, so_myung FROM `" & Replace(WSREC.DBDir & "", "`", "``") & "`.so " &
                                 "WHERE so_gubun = @gubun AND IFNULL(so_etc1, '') " & If(Hanbang, "=", "<>") & " 'Y' ORDER BY so_code"

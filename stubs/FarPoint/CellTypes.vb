@@ -22,6 +22,11 @@ Namespace FarPoint.Win.Spread.CellType
             Return value.ToString()
         End Function
 
+        ' What a printed page shows for the value.
+        Friend Overridable Function PrintText(value As Object) As String
+            Return Format(value)
+        End Function
+
         ' The value stored when the user finishes editing with this text.
         Friend Overridable Function Parse(text As String) As Object
             Return text
@@ -66,70 +71,34 @@ Namespace FarPoint.Win.Spread.CellType
 
     ' Pictures a check box shows for each state; Picture(index) or Picture.True and so on.
     Public Class CheckBoxPicture
-        Private ReadOnly _images As New Dictionary(Of FarPoint.Win.CheckBoxPictureIndex, Image)
+        Public Property [False] As Image
+        Public Property [True] As Image
+        Public Property FalsePressed As Image
+        Public Property TruePressed As Image
+        Public Property FalseDisabled As Image
+        Public Property TrueDisabled As Image
 
         Default Public Property Item(index As FarPoint.Win.CheckBoxPictureIndex) As Image
             Get
-                Dim img As Image = Nothing
-                _images.TryGetValue(index, img)
-                Return img
+                Select Case index
+                    Case FarPoint.Win.CheckBoxPictureIndex.True : Return [True]
+                    Case FarPoint.Win.CheckBoxPictureIndex.False : Return [False]
+                    Case FarPoint.Win.CheckBoxPictureIndex.TruePressed : Return TruePressed
+                    Case FarPoint.Win.CheckBoxPictureIndex.FalsePressed : Return FalsePressed
+                    Case FarPoint.Win.CheckBoxPictureIndex.TrueDisabled : Return TrueDisabled
+                    Case FarPoint.Win.CheckBoxPictureIndex.FalseDisabled : Return FalseDisabled
+                End Select
+                Return Nothing
             End Get
             Set(value As Image)
-                _images(index) = value
-            End Set
-        End Property
-
-        Public Property [False] As Image
-            Get
-                Return Item(FarPoint.Win.CheckBoxPictureIndex.False)
-            End Get
-            Set(value As Image)
-                Item(FarPoint.Win.CheckBoxPictureIndex.False) = value
-            End Set
-        End Property
-
-        Public Property [True] As Image
-            Get
-                Return Item(FarPoint.Win.CheckBoxPictureIndex.True)
-            End Get
-            Set(value As Image)
-                Item(FarPoint.Win.CheckBoxPictureIndex.True) = value
-            End Set
-        End Property
-
-        Public Property FalsePressed As Image
-            Get
-                Return Item(FarPoint.Win.CheckBoxPictureIndex.FalsePressed)
-            End Get
-            Set(value As Image)
-                Item(FarPoint.Win.CheckBoxPictureIndex.FalsePressed) = value
-            End Set
-        End Property
-
-        Public Property TruePressed As Image
-            Get
-                Return Item(FarPoint.Win.CheckBoxPictureIndex.TruePressed)
-            End Get
-            Set(value As Image)
-                Item(FarPoint.Win.CheckBoxPictureIndex.TruePressed) = value
-            End Set
-        End Property
-
-        Public Property FalseDisabled As Image
-            Get
-                Return Item(FarPoint.Win.CheckBoxPictureIndex.FalseDisabled)
-            End Get
-            Set(value As Image)
-                Item(FarPoint.Win.CheckBoxPictureIndex.FalseDisabled) = value
-            End Set
-        End Property
-
-        Public Property TrueDisabled As Image
-            Get
-                Return Item(FarPoint.Win.CheckBoxPictureIndex.TrueDisabled)
-            End Get
-            Set(value As Image)
-                Item(FarPoint.Win.CheckBoxPictureIndex.TrueDisabled) = value
+                Select Case index
+                    Case FarPoint.Win.CheckBoxPictureIndex.True : [True] = value
+                    Case FarPoint.Win.CheckBoxPictureIndex.False : [False] = value
+                    Case FarPoint.Win.CheckBoxPictureIndex.TruePressed : TruePressed = value
+                    Case FarPoint.Win.CheckBoxPictureIndex.FalsePressed : FalsePressed = value
+                    Case FarPoint.Win.CheckBoxPictureIndex.TrueDisabled : TrueDisabled = value
+                    Case FarPoint.Win.CheckBoxPictureIndex.FalseDisabled : FalseDisabled = value
+                End Select
             End Set
         End Property
     End Class
@@ -153,6 +122,10 @@ Namespace FarPoint.Win.Spread.CellType
 
         Friend Overrides Function Parse(text As String) As Object
             Return IsChecked(text)
+        End Function
+
+        Friend Overrides Function PrintText(value As Object) As String
+            Return If(IsChecked(value), "V", "") & If(String.IsNullOrEmpty(Caption), "", " " & Caption)
         End Function
 
         Friend Overrides ReadOnly Property EditsText As Boolean

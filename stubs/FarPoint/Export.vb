@@ -255,7 +255,7 @@ Namespace FarPoint.Win.Spread
                     Dim r = _printRow
                     _printRow += 1
                     If Not sv.Rows.Items(r).Visible Then Continue While
-                    Dim texts = cols.Select(Function(c) sv.Area.Text(r, c)).ToList()
+                    Dim texts = cols.Select(Function(c) If(TryCast(sv.LookAt(r, c).CellType, CellType.BaseCellType), SheetView.PlainType).PrintText(sv.Area.Data(r, c, False)?.Value)).ToList()
                     Dim aligns = cols.Select(Function(c) sv.LookAt(r, c).HAlign).ToList()
                     drawRow(texts, aligns, Nothing, (r + 1).ToString())
                 End While

@@ -5,6 +5,10 @@
 ' and raises CellClick, CellDoubleClick, KeyDown, ButtonClicked, TopChange, LeftChange, LeaveCell,
 ' EditChange, EditModeOff, ActiveSheetChanged, SelectionChanged and ColumnWidthChanged.
 ' The model is in SheetView.vb, cell types in CellTypes.vb, printing and Excel export in Export.vb.
+' In short, for callers: spread.Sheets(i) / ActiveSheet / ActiveSheetIndex; sheet.Cells(r, c).Value/Text/Tag,
+' sheet.Cells(r1, c1, r2, c2).Border; sheet.Columns("tag").Index; SortRows(col, ascending, showIndicator);
+' SetActiveCell, ActiveRowIndex; GetSelections (whole rows have Column -1); spread.GetCellRectangle(0, 0, r, c),
+' GetColumnHeaderRectangle(col); SetCursor(CursorType, Cursor); SaveExcel(file, flags); sheet.PrintInfo + PrintSheet(i).
 
 Namespace FarPoint.Win.Spread
     Public Class SheetViewCollection
@@ -28,19 +32,10 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Public Property Count As Integer
+        Public ReadOnly Property Count As Integer
             Get
                 Return Items.Count
             End Get
-            Set(value As Integer)
-                While Items.Count < value
-                    Add(New SheetView With {.SheetName = "Sheet" & (Items.Count + 1)})
-                End While
-                While Items.Count > Math.Max(0, value)
-                    Items.RemoveAt(Items.Count - 1)
-                End While
-                _owner.SheetsChanged()
-            End Set
         End Property
 
         Public Sub Add(sheet As SheetView)
@@ -336,10 +331,6 @@ Namespace FarPoint.Win.Spread
             Return If(ActiveSheet Is Nothing, -1, ActiveSheet.TopRow)
         End Function
 
-        Public Function GetViewportLeftColumn(columnViewportIndex As Integer) As Integer
-            Return If(ActiveSheet Is Nothing, -1, ActiveSheet.LeftColumn)
-        End Function
-
         ' The row at the bottom edge of the viewport; RowCount when the rows end above that edge.
         Public Function GetViewportBottomRow(rowViewportIndex As Integer) As Integer
             Dim sv = ActiveSheet
@@ -355,10 +346,6 @@ Namespace FarPoint.Win.Spread
 
         Public Sub SetViewportTopRow(rowViewportIndex As Integer, row As Integer)
             SetTop(row)
-        End Sub
-
-        Public Sub SetViewportLeftColumn(columnViewportIndex As Integer, column As Integer)
-            SetLeft(column)
         End Sub
 
         Public Sub SetActiveViewport(sheetIndex As Integer, rowViewportIndex As Integer, columnViewportIndex As Integer)
@@ -842,7 +829,7 @@ Namespace FarPoint.Win.Spread
             End If
             sv.SetActiveCell(row, column)
             ShowCell(sv, row, column)
-            If sv.Selections.Count > 0 Then RaiseSelectionChanged(sv, sv.Selections.Last())
+            RaiseSelectionChanged(sv, If(sv.Selections.LastOrDefault(), New Model.CellRange(row, column, 1, 1)))
             Invalidate()
             Return True
         End Function
@@ -966,7 +953,7 @@ Namespace FarPoint.Win.Spread
             MyBase.OnKeyDown(e)
             Dim sv = ActiveSheet
             If e.Handled OrElse sv Is Nothing OrElse sv.RowCount = 0 OrElse IsDisposed Then Return
-            Dim r = Math.Max(0, Math.Min(sv.ActiveRowIndex, sv.RowCount - 1))
+            Dim r = If(sv.ActiveRowIndex < 0, -1, Math.Min(sv.ActiveRowIndex, sv.RowCount - 1))
             Dim c = Math.Max(0, Math.Min(sv.ActiveColumnIndex, sv.ColumnCount - 1))
             Dim page = Math.Max(1, _dataRect.Height \ 20)
             Select Case e.KeyCode
@@ -988,7 +975,7 @@ Namespace FarPoint.Win.Spread
                     Return
             End Select
             e.Handled = True
-            MoveActive(sv, r, c, e.Shift, False)
+            MoveActive(sv, Math.Max(0, r), c, e.Shift, False)
         End Sub
 
         Private Shared Function NextVisibleRow(sv As SheetView, r As Integer, delta As Integer) As Integer

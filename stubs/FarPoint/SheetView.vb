@@ -117,18 +117,6 @@ Namespace FarPoint.Win.Spread
             _c1 = Math.Min(c1, c2) : _c2 = Math.Max(c1, c2)
         End Sub
 
-        Public ReadOnly Property Row As Integer
-            Get
-                Return _r1
-            End Get
-        End Property
-
-        Public ReadOnly Property Column As Integer
-            Get
-                Return _c1
-            End Get
-        End Property
-
         Private Function First() As CellData
             Return _area.Data(_r1, _c1, False)
         End Function
@@ -235,33 +223,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Font As Font
-            Get
-                Return _area.Look(_r1, _c1).Font
-            End Get
-            Set(v As Font)
-                SetAll(Sub(d) d.Style.Font = v)
-            End Set
-        End Property
-
-        Public Property HorizontalAlignment As CellHorizontalAlignment
-            Get
-                Return _area.Look(_r1, _c1).HAlign
-            End Get
-            Set(v As CellHorizontalAlignment)
-                SetAll(Sub(d) d.Style.HorizontalAlignment = v)
-            End Set
-        End Property
-
-        Public Property VerticalAlignment As CellVerticalAlignment
-            Get
-                Return _area.Look(_r1, _c1).VAlign
-            End Get
-            Set(v As CellVerticalAlignment)
-                SetAll(Sub(d) d.Style.VerticalAlignment = v)
-            End Set
-        End Property
-
         Public Property Border As FarPoint.Win.ComplexBorder
             Get
                 Return _area.Look(_r1, _c1).Border
@@ -300,10 +261,10 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
-    ' What rows and columns share: visibility, tag, label and a style for their cells.
+    ' What rows and columns share: visibility, tag, label, and (as a StyleInfo) the style of their cells.
     Public MustInherit Class RowColumnBase
+        Inherits StyleInfo
         Friend Sheet As SheetView
-        Friend ReadOnly Style As New StyleInfo
         Private _visible As Boolean = True
         Private _label As String
         Public Property Tag As Object
@@ -332,104 +293,6 @@ Namespace FarPoint.Win.Spread
             Set(value As String)
                 _label = value
                 Changed()
-            End Set
-        End Property
-
-        Public Property Locked As Boolean
-            Get
-                Return Style.Locked
-            End Get
-            Set(value As Boolean)
-                Style.Locked = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property BackColor As Color
-            Get
-                Return Style.BackColor
-            End Get
-            Set(value As Color)
-                Style.BackColor = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property ForeColor As Color
-            Get
-                Return Style.ForeColor
-            End Get
-            Set(value As Color)
-                Style.ForeColor = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property Font As Font
-            Get
-                Return Style.Font
-            End Get
-            Set(value As Font)
-                Style.Font = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property HorizontalAlignment As CellHorizontalAlignment
-            Get
-                Return Style.HorizontalAlignment
-            End Get
-            Set(value As CellHorizontalAlignment)
-                Style.HorizontalAlignment = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property VerticalAlignment As CellVerticalAlignment
-            Get
-                Return Style.VerticalAlignment
-            End Get
-            Set(value As CellVerticalAlignment)
-                Style.VerticalAlignment = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property CellType As CellType.ICellType
-            Get
-                Return Style.CellType
-            End Get
-            Set(value As CellType.ICellType)
-                Style.CellType = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property Border As FarPoint.Win.ComplexBorder
-            Get
-                Return Style.Border
-            End Get
-            Set(value As FarPoint.Win.ComplexBorder)
-                Style.Border = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property ImeMode As ImeMode
-            Get
-                Return Style.ImeMode
-            End Get
-            Set(value As ImeMode)
-                Style.ImeMode = value
-            End Set
-        End Property
-
-        Public Property VisualStyles As FarPoint.Win.VisualStyles
-            Get
-                Return Style.VisualStyles
-            End Get
-            Set(value As FarPoint.Win.VisualStyles)
-                Style.VisualStyles = value
             End Set
         End Property
     End Class
@@ -795,7 +658,11 @@ Namespace FarPoint.Win.Spread
                 Return Rows.Count
             End Get
             Set(value As Integer)
-                Rows.SetCount(Math.Max(0, value))
+                value = Math.Max(0, value)
+                Rows.SetCount(value)
+                If _activeRow >= value Then _activeRow = Math.Max(0, value - 1)
+                TopRow = Math.Max(0, Math.Min(TopRow, value - 1))
+                Selections.RemoveAll(Function(s) s.Row >= value)
                 Changed()
             End Set
         End Property
@@ -862,7 +729,8 @@ Namespace FarPoint.Win.Spread
         Public Sub RemoveRows(row As Integer, count As Integer)
             If row < 0 OrElse row >= Rows.Count Then Return
             Rows.Items.RemoveRange(row, Math.Min(count, Rows.Count - row))
-            If _activeRow >= Rows.Count Then _activeRow = Rows.Count - 1
+            If _activeRow >= Rows.Count Then _activeRow = Math.Max(0, Rows.Count - 1)
+            TopRow = Math.Max(0, Math.Min(TopRow, Rows.Count - 1))
             Selections.Clear()
             Changed()
         End Sub
@@ -1104,8 +972,8 @@ Namespace FarPoint.Win.Spread
             Dim styles As New List(Of StyleInfo)(4)
             Dim d = Area.Data(row, column, False)
             If d IsNot Nothing Then styles.Add(d.Style)
-            If row >= 0 AndAlso row < Rows.Count Then styles.Add(Rows.Items(row).Style)
-            If column >= 0 AndAlso column < Columns.Count Then styles.Add(Columns.Items(column).Style)
+            If row >= 0 AndAlso row < Rows.Count Then styles.Add(Rows.Items(row))
+            If column >= 0 AndAlso column < Columns.Count Then styles.Add(Columns.Items(column))
             styles.Add(DefaultStyle)
             Dim locked As Boolean? = Nothing
             For Each s In styles

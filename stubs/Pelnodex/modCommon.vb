@@ -119,6 +119,12 @@ Namespace pelnodexModCommon
         End Function
 
         ''' <summary>Connects con to the vendor's central server (TORNENOR_CENTRAL_HOST); the callers then work in its database "manual".</summary>
+        ''' <summary>Opens the column find pop-up over one sheet of spr.</summary>
+        Public Function SprSearchShow(spr As FarPoint.Win.Spread.FpSpread, sheet As Integer, col As Integer, mode As FrmSpreadSearch.SelectInfo) As FrmSpreadSearch
+            If spr Is Nothing OrElse sheet < 0 OrElse sheet >= spr.Sheets.Count Then Return Nothing
+            Return FrmSpreadSearch.ShowFor(spr.Sheets(sheet), col, mode)
+        End Function
+
         Public Sub ServerConnectMariaDB(ByRef con As MySqlConnection)
             If con Is Nothing Then con = New MySqlConnection()
             If con.State = ConnectionState.Open Then Exit Sub
@@ -152,6 +158,8 @@ Namespace pelnodexModCommon
             If TableExists(db, table) Then Exit Sub
             Dim template = If(Trim(baseName) = "", table, Trim(baseName))
             Dim stmt = SchemaStatement(template)
+            ' A dated table (JR202401) takes the month template of its family (jr000000).
+            If stmt = "" Then template = Regex.Replace(table, "\d{6}$", "000000") : stmt = SchemaStatement(template)
             If stmt = "" Then
                 Trace.WriteLine($"TableCreate: no CREATE TABLE for '{template}' in schema.sql")
                 Exit Sub

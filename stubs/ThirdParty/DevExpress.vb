@@ -24,7 +24,6 @@ Namespace DevExpress.Utils
     Public Class AppearanceOptions
         Public Property UseFont As Boolean
         Public Property UseBackColor As Boolean
-        Public Property UseForeColor As Boolean
         Public Property UseTextOptions As Boolean
     End Class
 
@@ -35,7 +34,6 @@ Namespace DevExpress.Utils
     Public Class AppearanceObject
         Public Property Font As Font
         Public Property BackColor As Color
-        Public Property ForeColor As Color
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
     End Class
@@ -111,39 +109,19 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
     End Class
 
-    ''' <summary>RadioGroup.Properties.Items: every change rebuilds the group's buttons.</summary>
+    ''' <summary>RadioGroup.Properties.Items: each item added rebuilds the group's buttons.</summary>
     Public Class RadioGroupItemCollection
         Inherits Collection(Of RadioGroupItem)
         Friend Owner As DevExpress.XtraEditors.RadioGroup
 
         Public Sub AddRange(items As RadioGroupItem())
             For Each i In items
-                MyBase.InsertItem(Count, i)
+                Add(i)
             Next
-            Changed()
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As RadioGroupItem)
             MyBase.InsertItem(index, item)
-            Changed()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            Changed()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            Changed()
-        End Sub
-
-        Protected Overrides Sub SetItem(index As Integer, item As RadioGroupItem)
-            MyBase.SetItem(index, item)
-            Changed()
-        End Sub
-
-        Private Sub Changed()
             If Owner IsNot Nothing Then Owner.BuildButtons()
         End Sub
     End Class
@@ -273,7 +251,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property ImageOptions As New ImageOptions
         Public Property ImageAlignToText As ImageAlignToText
-        Public Shadows Property AutoSizeMode As LabelAutoSizeMode
+        Public Property AutoSizeMode As LabelAutoSizeMode
 
         Public Sub New()
             TextAlign = ContentAlignment.MiddleLeft
@@ -301,20 +279,11 @@ Namespace DevExpress.XtraEditors
         Inherits Panel
     End Class
 
-    ''' <summary>A TextBox whose EditValue is its text; EditValueChanged follows TextChanged.</summary>
+    ''' <summary>A TextBox; EditValueChanged follows TextChanged.</summary>
     Public Class TextEdit
         Inherits TextBox
         Public ReadOnly Property Properties As New RepositoryItemTextEdit
         Public Event EditValueChanged As EventHandler
-
-        Public Property EditValue As Object
-            Get
-                Return Text
-            End Get
-            Set(value As Object)
-                Text = If(value Is Nothing, "", value.ToString())
-            End Set
-        End Property
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
@@ -364,7 +333,6 @@ Namespace DevExpress.XtraEditors
     Public Class DateEdit
         Inherits DateTimePicker
         Public ReadOnly Property Properties As New RepositoryItemDateEdit
-        Public Event EditValueChanged As EventHandler
         Private _hasValue As Boolean = True
 
         Public Property EditValue As Object
@@ -373,11 +341,8 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(v As Object)
                 If v Is Nothing OrElse TypeOf v Is DBNull Then
-                    If _hasValue Then
-                        _hasValue = False
-                        ApplyFormat()
-                        RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-                    End If
+                    _hasValue = False
+                    ApplyFormat()
                 Else
                     DateTime = CDate(v)
                 End If
@@ -389,14 +354,9 @@ Namespace DevExpress.XtraEditors
                 Return Value
             End Get
             Set(v As Date)
-                Dim wasEmpty = Not _hasValue
                 _hasValue = True
                 ApplyFormat()
-                If Value <> v Then
-                    Value = v
-                ElseIf wasEmpty Then
-                    RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-                End If
+                Value = v
             End Set
         End Property
 
@@ -406,7 +366,6 @@ Namespace DevExpress.XtraEditors
                 ApplyFormat()
             End If
             MyBase.OnValueChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
         End Sub
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
@@ -434,7 +393,6 @@ Namespace DevExpress.XtraEditors
         Inherits Panel
         Public ReadOnly Property Properties As New RepositoryItemRadioGroup
         Public Event SelectedIndexChanged As EventHandler
-        Public Event EditValueChanged As EventHandler
         Private _editValue As Object
 
         Public Sub New()
@@ -450,7 +408,6 @@ Namespace DevExpress.XtraEditors
                 Dim oldIndex = SelectedIndex
                 _editValue = value
                 CheckButtons()
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
                 If SelectedIndex <> oldIndex Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property

@@ -1,7 +1,6 @@
 ' Stand-in for DevComponents DotNetBar (OfficeForm, PanelEx, LabelX, ButtonX, TextBoxX, ComboBoxEx, CheckBoxX,
 ' GroupPanel, ListBoxAdv, ComboItem, MessageBoxEx), which can't be had here. Each control is the Windows Forms
 ' control it stands for; style-only properties are accepted and kept.
-Imports System.ComponentModel
 
 Namespace DevComponents.DotNetBar
 
@@ -117,10 +116,7 @@ Namespace DevComponents.DotNetBar
 
     Public Class RoundRectangleShapeDescriptor
         Public Property CornerSize As Integer
-        Public Sub New()
-            Me.New(2)
-        End Sub
-        Public Sub New(cornerSize As Integer)
+        Public Sub New(Optional cornerSize As Integer = 2)
             Me.CornerSize = cornerSize
         End Sub
     End Class
@@ -136,22 +132,11 @@ Namespace DevComponents.DotNetBar
         Public Property CanvasColor As Color
         Public Property ColorSchemeStyle As eDotNetBarStyle
         Public Property DisabledBackColor As Color
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Style As New ItemStyle
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
         End Sub
-
-        <Browsable(True)>
-        Public Overrides Property Text As String
-            Get
-                Return MyBase.Text
-            End Get
-            Set(value As String)
-                MyBase.Text = value
-            End Set
-        End Property
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
@@ -195,7 +180,6 @@ Namespace DevComponents.DotNetBar
 
     Public Class LabelX
         Inherits Label
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property BackgroundStyle As New ElementStyle
 
         Public Sub New()
@@ -231,7 +215,6 @@ Namespace DevComponents.DotNetBar
 
     Public Class ListBoxAdv
         Inherits ListBox
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property AutoScroll As Boolean
         Public Property CheckStateMember As String
@@ -269,7 +252,6 @@ Namespace DevComponents.DotNetBar.Controls
 
     Public Class TextBoxX
         Inherits TextBox
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Border As New ElementStyle
         Public Property DisabledBackColor As Color
         Public Property PreventEnterBeep As Boolean
@@ -293,7 +275,6 @@ Namespace DevComponents.DotNetBar.Controls
     ''' <summary>A CheckBox; with CheckBoxStyle = RadioButton it acts as a radio button among its siblings.</summary>
     Public Class CheckBoxX
         Inherits CheckBox
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property Style As eDotNetBarStyle
         Public Property CheckValue As Object
@@ -330,11 +311,8 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property CanvasColor As Color
         Public Property ColorSchemeStyle As eDotNetBarStyle
         Public Property DisabledBackColor As Color
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Style As New ElementStyle
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property StyleMouseDown As New ElementStyle
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property StyleMouseOver As New ElementStyle
 
         Public Sub New()
