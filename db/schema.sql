@@ -624,6 +624,19 @@ CREATE TABLE IF NOT EXISTS post571 LIKE post510;
 -- manual: the central server database of clsMyCon (queries come from the caller)
 -- ============================================================================================
 CREATE DATABASE IF NOT EXISTS manual CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
+USE manual;
+-- inquiries sent by FrmAdditionalServiceRequest
+CREATE TABLE IF NOT EXISTS as_request (
+  as_no INT NOT NULL AUTO_INCREMENT,
+  as_date DATETIME NOT NULL,
+  as_userid VARCHAR(20) NOT NULL DEFAULT '',
+  as_hospital VARCHAR(100) NOT NULL DEFAULT '',
+  as_name VARCHAR(50) NOT NULL DEFAULT '',
+  as_tel VARCHAR(30) NOT NULL DEFAULT '',
+  as_items TEXT NOT NULL,
+  as_memo TEXT NOT NULL,
+  PRIMARY KEY (as_no)
+);
 
 -- ============================================================================================
 -- cs2002: hard-coded in the subquery of frm인적사항조회 (dead code); same bh as the main database

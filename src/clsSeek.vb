@@ -117,6 +117,7 @@ Public Class clsSeek
             .P_sk.engSang = tengSang
 
             If Trim(Gubun) = "" Then Gubun = "코드"
+            .lblGubun.Text = Gubun
             ' The dialog opens only when the first read finds rows, but Code and Myung are
             ' overwritten from the form either way.
             If .SkRead(Gubun, Code, 0) = True Then .ShowDialog()

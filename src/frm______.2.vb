@@ -291,6 +291,7 @@ Public Class frm진료차트조회
 
     Private Sub cmbChoice_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChoice.SelectedIndexChanged
         lblSearchGubun.Text = ""
+        Call comboIndexSeek(cmbChoice.Text)
     End Sub
 
 

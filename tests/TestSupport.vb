@@ -54,7 +54,10 @@ Public Module TestSupport
                     act(f)
                 Finally
                     Dim guard As New Timer With {.Interval = 20000}
-                    AddHandler guard.Tick, Sub() guard.Stop() : If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                    AddHandler guard.Tick, Sub()
+                                               guard.Stop()
+                                               If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                                           End Sub
                     guard.Start()
                 End Try
             End Sub

@@ -388,8 +388,9 @@ Namespace FarPoint.Win.Spread
 
         ' Scrolls so that the cell is inside the viewport.
         Friend Sub ShowCell(sv As SheetView, row As Integer, column As Integer)
-            If sv IsNot ActiveSheet OrElse row < 0 OrElse row >= sv.RowCount Then Return
+            If sv IsNot ActiveSheet OrElse row < 0 OrElse row >= sv.RowCount OrElse Not IsHandleCreated Then Return
             EnsureLayout()
+            If _dataRect.Height <= 0 Then Return
             If row < sv.TopRow Then
                 SetTop(row)
             Else
