@@ -131,7 +131,7 @@ Public Class PatientSearchController
         SelectedValue = _view.GetSelectedValue()
 
         ' True only when the selected row carries a chart number.
-        Return Not String.IsNullOrEmpty(SelectedValue.Chart)
+        Return Not String.IsNullOrEmpty(SelectedValue?.Chart)
     End Function
 
     Public Sub LoadData(value As String)

@@ -11,7 +11,7 @@ Public Class clsPdfSearch
         Repeat:
         '次のページを探す
         Dim j As Integer
-        For j = nowPage To pagesAll - 1 'ループごとにnowPageが更新される
+        For j = nowPage To pagesAll 'ループごとにnowPageが更新される
             Dim pageText As String = pdfProc.GetPageText(j)
             ' Requiring j > nowPage skips the current page, so repeated calls move on to the next
             ' hit instead of returning the same page.
@@ -22,7 +22,7 @@ Public Class clsPdfSearch
             End If
             '最後まで行ったら最初から
             '一度nowPageを0にしてからrepeat前のfor文
-            If j = pagesAll - 1 Then
+            If j = pagesAll Then
                 ' The wrapped flag allows only one restart from page 0; reaching the end a second
                 ' time exits, and the function returns 0.
                 If wrapped Then Exit For

@@ -345,10 +345,11 @@ Namespace pelnodexModCommon
             End If
         End Sub
 
-        ''' <summary>Auto-completes the combo box from its items and selects the item starting with text.</summary>
+        ''' <summary>Auto-completes the combo box from its items and selects the item starting with text (by default the code, the first word, of the box's own text).</summary>
         Public Sub GubunAuto(cmb As ComboBox, text As String)
             cmb.AutoCompleteMode = AutoCompleteMode.SuggestAppend
             cmb.AutoCompleteSource = AutoCompleteSource.ListItems
+            If text = "" Then text = Split(Trim(cmb.Text) & " ", " ")(0)
             If text = "" Then Exit Sub
             For i = 0 To cmb.Items.Count - 1
                 If cmb.GetItemText(cmb.Items(i)).StartsWith(text, StringComparison.CurrentCultureIgnoreCase) Then
