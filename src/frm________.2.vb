@@ -121,7 +121,7 @@ Public Class frm병실입원환자조회
             '// 주민번호 복호화
             Select Case WSREC.DBEtc
                 Case "3"
-                    Jumin = DataRow.Item("it_jumin").Value
+                    Jumin = DataRow.Item("it_jumin") & ""
                 Case "4"
                     Jumin = DecryptValue(Trim(DataRow.Item("it_jumin") & ""), "")
             End Select

@@ -31,13 +31,6 @@ Public Module TestSupport
         End Using
     End Sub
 
-    ''' <summary>Empties the tables of db that a test fills.</summary>
-    Public Sub Clear(db As String, ParamArray tables() As String)
-        For Each t In tables
-            Sql(db, "DELETE FROM `" & t & "`")
-        Next
-    End Sub
-
     ''' <summary>Once a visible form of type T shows, runs act on it (inside its modal loop); closes it after 20 s if still open.</summary>
     Public Sub WhenShown(Of T As Form)(act As Action(Of T))
         Dim started = Date.Now
