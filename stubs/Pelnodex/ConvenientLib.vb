@@ -109,10 +109,10 @@ Namespace ConvenientLib.AddressSearchAPI
 
     ''' <summary>
     ''' Road-address search by keyword, page by page. Every keyword (split on spaces) must appear in
-    ''' the address; the rows come from the post5* tables of the "post" database.
+    ''' the address; the rows come from the post5* tables of the "post" database. There is no web
+    ''' service here to check the key against, so the key is taken and not checked.
     ''' </summary>
     Public Class AddressSearcher
-        Private ReadOnly _apiKey As String
         Private ReadOnly _pageSize As Integer
         Private _keyword As String = ""
 
@@ -121,7 +121,6 @@ Namespace ConvenientLib.AddressSearchAPI
         Public Property Details As List(Of AddressDetail) = New List(Of AddressDetail)
 
         Public Sub New(apiKey As String, pageSize As Integer)
-            _apiKey = apiKey
             _pageSize = If(pageSize > 0, pageSize, 10)
         End Sub
 
@@ -135,11 +134,6 @@ Namespace ConvenientLib.AddressSearchAPI
         Public Async Function SearchPage(page As Integer) As Task(Of Boolean)
             If _keyword = "" Then
                 Common = New AddressCommon With {.ErrorCode = "E0005", .ErrorMessage = "검색어가 입력되지 않았습니다."}
-                Details = New List(Of AddressDetail)
-                Return False
-            End If
-            If String.IsNullOrWhiteSpace(_apiKey) Then
-                Common = New AddressCommon With {.ErrorCode = "E0001", .ErrorMessage = "승인되지 않은 KEY 입니다."}
                 Details = New List(Of AddressDetail)
                 Return False
             End If
