@@ -798,6 +798,7 @@ Public Class clsSeek
 
                 End If
             Else
+                .txtMyung.Visible = True
                 If .JhRead("") Then
                     .TextVisible(.txtMyung)
                     .ShowDialog()
@@ -805,7 +806,6 @@ Public Class clsSeek
                 Else
                     JHsearch = False
                 End If
-                .txtMyung.Visible = True
             End If
             ' Code and Myung are overwritten from the form even when no rows were read.
             Code = .RECODE
@@ -857,6 +857,7 @@ Public Class clsSeek
         Using DpF As New frmdpSearch(Sub(dpModel As DpModel) dp = dpModel)
             TableExist(myCon, "", WSREC.DBDir, "dp", False)
             DpF.Gubun = Gubun
+            DpF.ChangedGubunSpread(Gubun)
 
             If DpF.DataQuery(Code) Then
                 DpF.StartPosition = FormStartPosition.CenterParent
