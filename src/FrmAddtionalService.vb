@@ -60,6 +60,7 @@ Public Class FrmAddtionalService
     rqs = New FrmAdditionalServiceRequest(listAS)
     rqs.rUsrR = cUsrR
     rqs.ShowDialog()
+    rqs.Dispose()
 
   End Sub
 
