@@ -20,8 +20,9 @@ Public Class frmYeChasu
         sqlstmt = " SELECT * FROM kt WHERE kt_code = '13" & Replace(Replace(irpc, "\", "\\"), "'", "''") & "' "
         rcd = My_SELECT(myCon, sqlstmt, WSREC.DBDir)
         If rcd.Rows.Count = 0 Then
-            ' ybChasu stays "" when nothing matches.
-            rcd = Nothing : Me.Close() : Exit Sub
+            ' ybChasu stays "" when nothing matches. Closed once the dialog runs: a close inside Load
+            ' would dispose the form (FormClosed) before ShowDialog starts its loop.
+            rcd = Nothing : BeginInvoke(New MethodInvoker(AddressOf Close)) : Exit Sub
         End If
 
         Me.lblMyung.Text = rcd.Rows(0)!kt_myung & ""
@@ -32,7 +33,7 @@ Public Class frmYeChasu
         sqlstmt &= " ORDER BY vcntime "
         rcd = My_SELECT(myCon, sqlstmt, WSREC.DBDir)
         If rcd.Rows.Count = 0 Then
-            rcd = Nothing : Me.Close() : Exit Sub
+            rcd = Nothing : BeginInvoke(New MethodInvoker(AddressOf Close)) : Exit Sub
         End If
 
         For Each rRow As Data.DataRow In rcd.Rows

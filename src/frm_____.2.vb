@@ -25,6 +25,7 @@ Public Class frm약수가조회
     Private RowCnt As Integer
     Private DblClickCheck As Boolean
     Private SaveGubun As String = "^"
+    Private SaveCode As String = ""
     Public nonMessage As Boolean
     Private limitCnt As Integer
 
@@ -119,6 +120,9 @@ Public Class frm약수가조회
         Dim SqlQuery As String
         Dim ssView As FarPoint.Win.Spread.SheetView
 
+        ' A next page repeats the last search; the host's code (and 항목코드) is in no search box.
+        If Not TopChange Then SaveCode = Scode
+        If TopChange AndAlso Scode = "" Then Scode = SaveCode
         ' yyyyMMdd strings compare in date order. A row is kept when its suspension date is blank
         ' or later than today.
         stDate = Format(Date.Now, "yyyyMMdd")

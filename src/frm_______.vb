@@ -14,7 +14,7 @@ Public Class frm비급여코드조회
     Private Sub frmYakgaBigubSearch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FocusHighLight(Me)
         SpreadSetCursor(Me)
-        cmbSeek.SelectedIndex = 0
+        If cmbSeek.SelectedIndex < 0 Then cmbSeek.SelectedIndex = 0
         cmbBigubIndex.SelectedIndex = 0
     End Sub
     Public Function ListLoad(ByVal seekIndex As Integer, ByVal seekCode As String, Optional ByVal bigupIndex As Integer = 0, Optional ByVal oneSeek As Boolean = False) As Boolean

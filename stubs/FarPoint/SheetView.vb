@@ -661,6 +661,8 @@ Namespace FarPoint.Win.Spread
                 value = Math.Max(0, value)
                 Rows.SetCount(value)
                 If _activeRow >= value Then _activeRow = Math.Max(0, value - 1)
+                ' There is always an active cell once rows exist (a designer's -1 means only "no rows yet").
+                If _activeRow < 0 AndAlso value > 0 Then _activeRow = 0 : _activeColumn = Math.Max(0, _activeColumn)
                 TopRow = Math.Max(0, Math.Min(TopRow, value - 1))
                 Selections.RemoveAll(Function(s) s.Row >= value)
                 Changed()
