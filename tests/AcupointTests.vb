@@ -7,16 +7,6 @@ Imports Xunit
 ' Rows use point codes P3T… and fee code P3TYS.
 Public Class AcupointTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
-    ''' <summary>One click on a cell, or on its column header (just above row 0).</summary>
-    Private Shared Sub Click(spr As FpSpread, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left, Optional header As Boolean = False)
-        Dim r = spr.GetCellRectangle(0, 0, row, col)
-        TestSupport.Raise(spr, "OnMouseDown", New MouseEventArgs(button, 1, r.X + r.Width \ 2, If(header, r.Y - 4, r.Y + r.Height \ 2), 0))
-    End Sub
-
     ''' <summary>Clicks the check box whose caption is the point's name.</summary>
     Private Shared Sub Check(spr As FpSpread, caption As String)
         Dim sv = spr.ActiveSheet

@@ -6,10 +6,6 @@ Imports Xunit
 ' Rows use charts 774499… and ZZP4T…, ward 775 room 0009, kt/br group 78, vaccines P4TV…, names P4T…
 Public Class AdmissionCodeTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function Cells(f As Form, spr As String, col As Integer) As List(Of String)
         Dim sv = Ctl(Of FpSpread)(f, spr).ActiveSheet
         Return Enumerable.Range(0, sv.RowCount).Select(Function(i) CStr(sv.Cells(i, col).Value & "")).ToList()

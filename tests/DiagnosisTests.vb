@@ -6,10 +6,6 @@ Imports Xunit
 ' Rows use codes Q9T…/Q9U…/Q9X…, chart P2T0001 and group codes P2T…
 Public Class DiagnosisTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function Col(spr As FpSpread, tag As String) As Integer
         Return spr.ActiveSheet.Columns(tag).Index
     End Function
@@ -17,12 +13,6 @@ Public Class DiagnosisTests
     Private Shared Function Text(spr As FpSpread, row As Integer, tag As String) As String
         Return spr.ActiveSheet.Cells(row, Col(spr, tag)).Value & ""
     End Function
-
-    ''' <summary>One click on a cell, or on its column header (just above row 0, the list being at its top).</summary>
-    Private Shared Sub Click(spr As FpSpread, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left, Optional header As Boolean = False)
-        Dim r = spr.GetCellRectangle(0, 0, row, col)
-        TestSupport.Raise(spr, "OnMouseDown", New MouseEventArgs(button, 1, r.X + r.Width \ 2, If(header, r.Y - 4, r.Y + r.Height \ 2), 0))
-    End Sub
 
     ''' <summary>Right-clicks a header to open its search box, types the text and presses Enter.</summary>
     Private Shared Sub Search(f As frm상병기호조회, tag As String, box As String, value As String)

@@ -6,10 +6,6 @@ Imports Xunit
 ' Rows use codes Q3B…, Q3C… (5010 fee codes) and Q3S… (3010 ingredients), vaccine kt code 13Q8.
 Public Class DrugCodeTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function Col0(spr As FpSpread) As String()
         Dim sv = spr.ActiveSheet
         Return Enumerable.Range(0, sv.RowCount).Select(Function(i) CStr(sv.Cells(i, 0).Value & "")).ToArray()

@@ -18,10 +18,6 @@ Public Class InfoServiceTests
     Private Const Tel As String = "010-5555-0350"
     Private Const KimsList As String = "https://www.kimsonline.co.kr/drugcenter/search/detailsearchlist?Page=1&kdcode="
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Sub Pump(done As Func(Of Boolean))
         Dim limit = Date.Now.AddSeconds(30)
         Do Until done() OrElse Date.Now > limit

@@ -7,10 +7,6 @@ Imports Xunit
 ' MRDicSeek, MrFormList. Rows use codes 946…/Q4B…, names Q4B…, dp kind "Q4".
 Public Class InstitutionTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function Col(f As Form, spr As String, c As Integer) As List(Of String)
         Dim sv = Ctl(Of FpSpread)(f, spr).ActiveSheet
         Return Enumerable.Range(0, sv.RowCount).Select(Function(i) CStr(sv.Cells(i, c).Value & "")).ToList()

@@ -7,10 +7,6 @@ Imports Xunit
 ' Rows: postal codes 991xx, charts 991000xx, jin kind 97, so codes P1…, as_userid p1.
 Public Class PatientAddressTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function RowOf(spr As FpSpread, col As Integer, value As String) As Integer
         Return Enumerable.Range(0, spr.ActiveSheet.RowCount).First(Function(r) spr.ActiveSheet.Cells(r, col).Value & "" = value)
     End Function

@@ -5,10 +5,6 @@ Imports Xunit
 ' Rows use charts P2BT…, classification names P2BT…, kt codes 6295/6296 and table gi203101.
 Public Class PatientListTests
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function Text(spr As FpSpread, row As Integer, tag As String) As String
         Return spr.ActiveSheet.Cells(row, spr.ActiveSheet.Columns(tag).Index).Value & ""
     End Function

@@ -68,6 +68,17 @@ Public Module TestSupport
         Raise(ctl, "OnKeyDown", New KeyEventArgs(key))
     End Sub
 
+    ''' <summary>A control of the form by name (the designers' controls are Friend).</summary>
+    Public Function Ctl(Of T As Control)(f As Form, name As String) As T
+        Return CType(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Clicks a cell (or, with header, the column header above it) of a spread's active sheet.</summary>
+    Public Sub Click(spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left, Optional header As Boolean = False)
+        Dim r = spr.GetCellRectangle(0, 0, row, col)
+        Raise(spr, "OnMouseDown", New MouseEventArgs(button, 1, r.X + r.Width \ 2, If(header, r.Y - 4, r.Y + r.Height \ 2), 0))
+    End Sub
+
     ''' <summary>Double-clicks a cell of a spread's active sheet with the left button.</summary>
     Public Sub DoubleClickCell(spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer)
         Dim r = spr.GetCellRectangle(0, 0, row, col)
