@@ -136,8 +136,44 @@ Partial Class SelfMedView
         '
         Me.sprJy_Sheet1.Reset()
         Me.sprJy_Sheet1.SheetName = "Sheet1"
-        Me.sprJy_Sheet1.ColumnCount = 0
+        Me.sprJy_Sheet1.ColumnCount = 6
         Me.sprJy_Sheet1.RowCount = 0
+        Me.sprJy_Sheet1.ColumnHeader.Cells.Get(0, 0).Value = "일자"
+        Me.sprJy_Sheet1.ColumnHeader.Cells.Get(0, 1).Value = "코드"
+        Me.sprJy_Sheet1.ColumnHeader.Cells.Get(0, 2).Value = "명칭"
+        Me.sprJy_Sheet1.ColumnHeader.Cells.Get(0, 3).Value = "수량"
+        Me.sprJy_Sheet1.ColumnHeader.Cells.Get(0, 4).Value = "횟수"
+        Me.sprJy_Sheet1.ColumnHeader.Cells.Get(0, 5).Value = "일수"
+        Me.sprJy_Sheet1.Columns.Get(0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprJy_Sheet1.Columns.Get(0).Label = "일자"
+        Me.sprJy_Sheet1.Columns.Get(0).Locked = True
+        Me.sprJy_Sheet1.Columns.Get(0).Tag = "일자"
+        Me.sprJy_Sheet1.Columns.Get(0).Width = 80.0!
+        Me.sprJy_Sheet1.Columns.Get(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprJy_Sheet1.Columns.Get(1).Label = "코드"
+        Me.sprJy_Sheet1.Columns.Get(1).Locked = True
+        Me.sprJy_Sheet1.Columns.Get(1).Tag = "코드"
+        Me.sprJy_Sheet1.Columns.Get(1).Width = 80.0!
+        Me.sprJy_Sheet1.Columns.Get(2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        Me.sprJy_Sheet1.Columns.Get(2).Label = "명칭"
+        Me.sprJy_Sheet1.Columns.Get(2).Locked = True
+        Me.sprJy_Sheet1.Columns.Get(2).Tag = "명칭"
+        Me.sprJy_Sheet1.Columns.Get(2).Width = 250.0!
+        Me.sprJy_Sheet1.Columns.Get(3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        Me.sprJy_Sheet1.Columns.Get(3).Label = "수량"
+        Me.sprJy_Sheet1.Columns.Get(3).Locked = True
+        Me.sprJy_Sheet1.Columns.Get(3).Tag = "수량"
+        Me.sprJy_Sheet1.Columns.Get(3).Width = 50.0!
+        Me.sprJy_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        Me.sprJy_Sheet1.Columns.Get(4).Label = "횟수"
+        Me.sprJy_Sheet1.Columns.Get(4).Locked = True
+        Me.sprJy_Sheet1.Columns.Get(4).Tag = "횟수"
+        Me.sprJy_Sheet1.Columns.Get(4).Width = 50.0!
+        Me.sprJy_Sheet1.Columns.Get(5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        Me.sprJy_Sheet1.Columns.Get(5).Label = "일수"
+        Me.sprJy_Sheet1.Columns.Get(5).Locked = True
+        Me.sprJy_Sheet1.Columns.Get(5).Tag = "일수"
+        Me.sprJy_Sheet1.Columns.Get(5).Width = 50.0!
         Me.sprJy_Sheet1.OperationMode = FarPoint.Win.Spread.OperationMode.ExtendedSelect
         Me.sprJy_Sheet1.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
         '

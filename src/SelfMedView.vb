@@ -1,7 +1,7 @@
-Imports System.Reflection
 Imports FarPoint.Win.Spread
 Imports pelnodexCalculateStructure.clsCalculateStructure
 Imports pelnodexModComSpread
+Imports pelnodexModCommon.modCommon
 
 ''' <summary>
 ''' SelfMed list of one patient over a period (SelfMedController 의 view). Modeless; returns nothing.
@@ -70,33 +70,20 @@ Public Class SelfMedView
     End Property
 
     ''' <summary>
-    ''' One row per record, one column per public field or property of jyRecord (header = its name).
+    ''' One row per record, in the designer's columns.
     ''' </summary>
     Public Sub Display(jyRs As List(Of jyRecord)) Implements ISelfMed.Display
-        Dim members As New List(Of MemberInfo)
-        members.AddRange(GetType(jyRecord).GetFields(BindingFlags.Public Or BindingFlags.Instance))
-        members.AddRange(GetType(jyRecord).GetProperties(BindingFlags.Public Or BindingFlags.Instance).
-                         Where(Function(p) p.CanRead AndAlso p.GetIndexParameters().Length = 0))
-
         Sv.RowCount = 0
-        Sv.ColumnCount = members.Count
-        For c As Integer = 0 To members.Count - 1
-            Sv.Columns.Get(c).Label = members(c).Name
-        Next
         If jyRs Is Nothing Then Exit Sub
 
         Sv.RowCount = jyRs.Count
         For r As Integer = 0 To jyRs.Count - 1
-            Dim rec As Object = jyRs(r)
-            For c As Integer = 0 To members.Count - 1
-                Dim value As Object
-                If TypeOf members(c) Is FieldInfo Then
-                    value = CType(members(c), FieldInfo).GetValue(rec)
-                Else
-                    value = CType(members(c), PropertyInfo).GetValue(rec, Nothing)
-                End If
-                Sv.Cells(r, c).Value = If(TypeOf value Is Date, CDate(value).ToString("yyyy-MM-dd"), Convert.ToString(value))
-            Next
+            Sv.Cells(r, Sv.Columns("일자").Index).Value = sFormat(jyRs(r).ymd, "0000-00-00")
+            Sv.Cells(r, Sv.Columns("코드").Index).Value = jyRs(r).code
+            Sv.Cells(r, Sv.Columns("명칭").Index).Value = jyRs(r).myung
+            Sv.Cells(r, Sv.Columns("수량").Index).Value = jyRs(r).qty
+            Sv.Cells(r, Sv.Columns("횟수").Index).Value = jyRs(r).cnt
+            Sv.Cells(r, Sv.Columns("일수").Index).Value = jyRs(r).days
         Next
     End Sub
 

@@ -152,4 +152,34 @@ Public Class AcupointTests
         Assert.False(New clsSeek().hyulAdd(WSREC, myCon, "P3TYS", codes))
         Assert.Equal("", codes)
     End Sub
+
+    <Fact>
+    Public Sub HyulAddWithTheCodeBoxSetFindsTheFirstRowAndClosesTheBoxWithTheDialog()
+        TestSupport.Host()
+        Rows()
+        Dim codes = "", takesInput = False, found = ""
+        TestSupport.WhenShown(Of frmHyulAdd)(
+            Sub(f)
+                Ctl(Of ComboBox)(f, "cmbSearchShow").SelectedIndex = 1     ' 코드, kept for the next time
+                Ctl(Of Button)(f, "cmdExit").PerformClick()
+            End Sub)
+        Call New clsSeek().hyulAdd(WSREC, myCon, "P3TYS", codes)
+        TestSupport.WhenShown(Of pelnodexModCommon.FrmSpreadSearch)(
+            Sub(p)
+                Dim f = CType(p.Owner, frmHyulAdd), spr = Ctl(Of FpSpread)(f, "sprHy")
+                takesInput = p.Enabled AndAlso p.ContainsFocus
+                p.Controls.OfType(Of TextBox)().Single().Text = "P3T03"
+                p.Controls.OfType(Of Button)().Single().PerformClick()   ' 찾기
+                found = spr.ActiveSheet.ActiveRowIndex & "," & p.IsDisposed
+                TestSupport.DoubleClickCell(spr, 0, 1)
+                Ctl(Of ComboBox)(f, "cmbSearchShow").SelectedIndex = 0
+                TestSupport.WhenShown(Of pelnodexModCommon.FrmSpreadSearch)(Sub(box) Ctl(Of Button)(f, "btnAdd").PerformClick())
+                Click(spr, 0, 2, MouseButtons.Right, True)              ' a name box, left open
+            End Sub)
+        Assert.True(New clsSeek().hyulAdd(WSREC, myCon, "P3TYS", codes))
+        Assert.True(takesInput)
+        Assert.Equal("0,True", found)
+        Assert.Equal("P3T03", codes)
+        Assert.DoesNotContain(Application.OpenForms.OfType(Of pelnodexModCommon.FrmSpreadSearch)(), Function(x) x.Visible)
+    End Sub
 End Class

@@ -157,6 +157,21 @@ Public Class AdmissionCodeTests
     End Sub
 
     <Fact>
+    Public Sub JnQueryMakesAMissingCjrMonthAsAVisitTableThenPicksFromIt()
+        TestSupport.Host()
+        TestSupport.Sql("jinryo01", "DROP TABLE IF EXISTS cjr209606")
+        Dim code = "", seen As New List(Of String)
+        Dim tm = TestSupport.Answering(seen)
+        Assert.False(New clsSeek().jnQuery(WSREC, myCon, "CJN", "209606", "1", code))
+        tm.Stop()
+        Assert.Equal({"진료환자가 없습니다.!!"}, seen)
+        TestSupport.Sql("jinryo01", "INSERT INTO cjr209606 (jr_chart, jr_weibgu, jr_yuhyung, jr_suname, jr_jinchal) VALUES ('77449931', '1', '04', 'P4T입원', '1')")
+        TestSupport.WhenShown(Of frm진료차트조회)(Sub(f) TestSupport.DoubleClickCell(Ctl(Of FpSpread)(f, "sprJr"), 0, 2))
+        Assert.True(New clsSeek().jnQuery(WSREC, myCon, "CJN", "209606", "1", code))
+        Assert.Equal("7744993104", code)
+    End Sub
+
+    <Fact>
     Public Sub IRYsSearchListsTheUnexpiredLotsOfTheVaccineAndReturnsTheRow()
         TestSupport.Host()
         TestSupport.Sql("clinic", "DELETE FROM irlotno WHERE vcncode LIKE 'P4TV%'")

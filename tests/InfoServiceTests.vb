@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Threading
 Imports CefSharp.WinForms
 Imports FarPoint.Win.Spread
@@ -28,19 +27,6 @@ Public Class InfoServiceTests
 
     Private Shared Function Shown(Of T As Form)() As List(Of T)
         Return Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToList()
-    End Function
-
-    ' Reads and closes each message box, as the user does.
-    Private Shared Function Answering(seen As List(Of String)) As System.Windows.Forms.Timer
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                For Each f In Shown(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm")
-                                    seen.Add(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f) & "")
-                                    f.Close()
-                                Next
-                            End Sub
-        tm.Start()
-        Return tm
     End Function
 
     Private Shared Function Pdf(name As String, ParamArray pages() As String) As String
@@ -191,6 +177,23 @@ Public Class InfoServiceTests
             con.Open()
             Assert.Equal("p5user|피오 의원|오문의|" & items & "|p5 문의", cmd.ExecuteScalar())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdditionalServiceTitlesTheGuideWithTheClickedItemInFull()
+        Host()
+        Dim title = "", width = 0, needed = 0
+        WhenShown(Of FrmAddtionalService)(
+            Sub(f)
+                Dim lbl = Ctl(Of Label)(f, "lblTitle")
+                Click(Ctl(Of FpSpread)(f, "sprList"), 3, 1)
+                title = lbl.Text : width = lbl.Width : needed = TextRenderer.MeasureText(lbl.Text, lbl.Font, Size.Empty, TextFormatFlags.NoPadding).Width
+                Ctl(Of Button)(f, "btnExit").PerformClick()
+            End Sub)
+        Call New clsSeek().ShowAdditionalService(New userRecord With {.ID = "p5user", .Name = "피오"})
+        Pump(Function() title <> "" AndAlso Shown(Of FrmAddtionalService)().Count = 0)
+        Assert.Equal("키오스크(KIOSK)", title)
+        Assert.InRange(width, needed, needed * 2)
     End Sub
 
     <Fact>

@@ -163,9 +163,10 @@ Public Class PatientListTests
         Call New clsSeek().ShowSelfMed("01", "P2BT31", "20250110", "2")
         Dim f = Open(Of SelfMedView)()
         Dim sv = Ctl(Of FpSpread)(f, "sprJy").ActiveSheet
-        Dim codes = Function() String.Join(",", Enumerable.Range(0, sv.RowCount).Select(
-            Function(i) sv.Cells(i, Enumerable.Range(0, sv.ColumnCount).First(Function(c) sv.Columns(c).Label = "code")).Value & ""))
+        Dim codes = Function() String.Join(",", Enumerable.Range(0, sv.RowCount).Select(Function(i) sv.Cells(i, sv.Columns("코드").Index).Value & ""))
+        Assert.Equal({"일자", "코드", "명칭", "수량", "횟수", "일수"}, Enumerable.Range(0, sv.ColumnCount).Select(Function(c) sv.Columns(c).Label))
         Assert.Equal("P2BY1", codes())                             ' 2025-01-10 to 2025-04-10
+        Assert.Equal("2025-01-12", sv.Cells(0, sv.Columns("일자").Index).Value)
         Assert.Equal("P2BT31(P2BT31)", Ctl(Of Control)(f, "lblChart").Text)
         Ctl(Of DevExpress.XtraEditors.DateEdit)(f, "dteEDate").EditValue = New Date(2025, 4, 30)
         Ctl(Of Button)(f, "btnSearch").PerformClick()

@@ -57,6 +57,19 @@ Public Module TestSupport
         tm.Start()
     End Sub
 
+    ''' <summary>Reads and closes each message box, as the user does, until the timer is stopped.</summary>
+    Public Function Answering(seen As List(Of String)) As Timer
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
+                                    seen.Add(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f) & "")
+                                    f.Close()
+                                Next
+                            End Sub
+        tm.Start()
+        Return tm
+    End Function
+
     ''' <summary>Calls a control's protected On… method, as the user's input would.</summary>
     Public Sub Raise(ctl As Control, method As String, e As EventArgs)
         Dim m = ctl.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing)

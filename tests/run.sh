@@ -2,6 +2,7 @@
 # The README's test command: builds the tests and runs them under Mono with xunit's console runner.
 set -eo pipefail
 cd "$(dirname "$0")"
+export TORNENOR_SCHEMA="${TORNENOR_SCHEMA:-$(cd .. && pwd)/db/schema.sql}"
 export MONO_IOMAP=all DISPLAY="${DISPLAY:-:99}"
 dotnet build torneNor.Tests.vbproj -nologo -v q
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)

@@ -59,8 +59,19 @@ Namespace pelnodexModCommon
             Dim f As New FrmSpreadSearch(sheet, column, mode, startRow, closeOnFind)
             f.Location = Cursor.Position
             Dim owner = sheet.FpSpread?.FindForm()
-            If owner IsNot Nothing Then f.Show(owner) Else f.Show()
-            f.txtFind.Focus()
+            If owner Is Nothing OrElse Not owner.IsHandleCreated Then
+                f.Show()
+                f.txtFind.Focus()
+                Return f
+            End If
+            ' Closed with its owner, as Windows Forms does; shown once the owner's loop runs (Mono disables the
+            ' windows that are open when a modal loop starts, so one shown from a dialog's Shown took no input).
+            AddHandler owner.FormClosed, Sub() If Not f.IsDisposed Then f.Close()
+            owner.BeginInvoke(New MethodInvoker(Sub()
+                                                    If owner.IsDisposed OrElse Not owner.Visible OrElse f.IsDisposed Then Return
+                                                    f.Show(owner)
+                                                    f.txtFind.Focus()
+                                                End Sub))
             Return f
         End Function
 

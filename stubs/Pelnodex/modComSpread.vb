@@ -150,11 +150,12 @@ Namespace pelnodexModComSpread
             Return rows.ToList()
         End Function
 
-        ' The find pop-up for the clicked header's column.
-        Public Function ShowSheetSearch(sv As SheetView, e As CellClickEventArgs, Optional startRow As Integer = 0,
+        ' The find pop-up for the clicked header's column; startRow is the first row searched, counted from 1 as
+        ' the row headers show it.
+        Public Function ShowSheetSearch(sv As SheetView, e As CellClickEventArgs, Optional startRow As Integer = 1,
                                         Optional mode As FrmSpreadSearch.SelectInfo = FrmSpreadSearch.SelectInfo.[False],
                                         Optional closeOnFind As Boolean = False) As FrmSpreadSearch
-            Return FrmSpreadSearch.ShowFor(sv, e.Column, mode, startRow, closeOnFind)
+            Return FrmSpreadSearch.ShowFor(sv, e.Column, mode, startRow - 1, closeOnFind)
         End Function
 
         ' Makes the first row whose cell in col matches text active (exact: the whole text, otherwise the

@@ -152,11 +152,12 @@ Namespace pelnodexModCommon
 
         ''' <summary>
         ''' Creates a missing table from its CREATE statement in db/schema.sql. baseName, when given,
-        ''' names the statement used as the template (for dated tables such as JR202401).
+        ''' names the statement used as the template (for dated tables such as JR202401); "jinryo" names
+        ''' the visit tables, JR and CJR months alike, made as jr000000.
         ''' </summary>
         Public Sub TableCreate(con As MySqlConnection, baseName As String, db As String, table As String)
             If TableExists(db, table) Then Exit Sub
-            Dim template = If(Trim(baseName) = "", table, Trim(baseName))
+            Dim template = If(Trim(baseName) = "", table, If(Trim(baseName).ToLower() = "jinryo", "jr000000", Trim(baseName)))
             Dim stmt = SchemaStatement(template)
             ' A dated table (JR202401) takes the month template of its family (jr000000).
             If stmt = "" Then template = Regex.Replace(table, "\d{6}$", "000000") : stmt = SchemaStatement(template)

@@ -251,10 +251,22 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property ImageOptions As New ImageOptions
         Public Property ImageAlignToText As ImageAlignToText
+        Private _autoSizeMode As LabelAutoSizeMode
+
+        ' Default sizes the label to its text; Vertical keeps the designer's width (and height).
         Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return _autoSizeMode
+            End Get
+            Set(value As LabelAutoSizeMode)
+                _autoSizeMode = value
+                AutoSize = (value = LabelAutoSizeMode.Default)
+            End Set
+        End Property
 
         Public Sub New()
             TextAlign = ContentAlignment.MiddleLeft
+            AutoSize = True
         End Sub
 
         Protected Overrides Sub OnCreateControl()
