@@ -157,7 +157,9 @@ Namespace pelnodexModCommon
         ''' </summary>
         Public Sub TableCreate(con As MySqlConnection, baseName As String, db As String, table As String)
             If TableExists(db, table) Then Exit Sub
-            Dim template = If(Trim(baseName) = "", table, If(Trim(baseName).ToLower() = "jinryo", "jr000000", Trim(baseName)))
+            Dim template = Trim(baseName)
+            If LCase(template) = "jinryo" Then template = "jr000000"
+            If template = "" Then template = table
             Dim stmt = SchemaStatement(template)
             ' A dated table (JR202401) takes the month template of its family (jr000000).
             If stmt = "" Then template = Regex.Replace(table, "\d{6}$", "000000") : stmt = SchemaStatement(template)
