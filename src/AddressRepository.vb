@@ -37,7 +37,7 @@ Public Class AddressRepository
                     .Myung = detail.도로명주소1,
                     .YakChing = $"{detail.도로명}({detail.읍면동명}) {detail.건물명} {bunji}",
                     .Post = detail.우편번호,
-                    .Bunji = detail.건물본번,
+                    .Bunji = bunji,
                     .Dong = detail.읍면동명,
                     .Apt = detail.건물명,
                     .Juso = detail.도로명주소,
