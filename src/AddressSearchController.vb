@@ -102,25 +102,28 @@ Public Class AddressSearchController
         Dim searchText = _view.SearchText
 
         _view.IsLoading = True
+        Try
 
-        Select Case _view.SearchKind
-            Case AddressSearchKind.지번
-                addressList = _addressRepository.GetJibunAddresses(searchText)
-            Case AddressSearchKind.도로명
-                addressList = Await _addressRepository.GetDoroAddresses(_view.Sido, searchText)
-            Case Else
-                ' The next page ignores the current search text.
-                If (searchNext) Then
-                    addressList = Await _addressRepository.GetDoroAddressesNextPageFromAPI()
-                ElseIf (String.IsNullOrWhiteSpace(searchText)) Then
-                    addressList = New List(Of AddressModel)
-                Else
-                    addressList = Await _addressRepository.GetDoroAddressesFromAPI(searchText, errorMessageAction)
-                End If
+            Select Case _view.SearchKind
+                Case AddressSearchKind.지번
+                    addressList = _addressRepository.GetJibunAddresses(searchText)
+                Case AddressSearchKind.도로명
+                    addressList = Await _addressRepository.GetDoroAddresses(_view.Sido, searchText)
+                Case Else
+                    ' The next page ignores the current search text.
+                    If (searchNext) Then
+                        addressList = Await _addressRepository.GetDoroAddressesNextPageFromAPI()
+                    ElseIf (String.IsNullOrWhiteSpace(searchText)) Then
+                        addressList = New List(Of AddressModel)
+                    Else
+                        addressList = Await _addressRepository.GetDoroAddressesFromAPI(searchText, errorMessageAction)
+                    End If
 
-        End Select
+            End Select
 
-        _view.IsLoading = False
+        Finally
+            _view.IsLoading = False
+        End Try
 
         Return addressList
     End Function
