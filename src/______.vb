@@ -125,11 +125,14 @@ Public Class frm인적사항조회
         Dim ds As DataTable = Nothing
         Dim ijRec As injukRecord
         Dim sm As String = "", sql As String
+        Dim sn As String = "", st As String = ""
 
         With sprWj.ActiveSheet
             If nextSeek Then
                 If .GetLastNonEmptyRow(NonEmptyItemFlag.Data) > -1 Then
                     sm = Trim(.Cells(.GetLastNonEmptyRow(NonEmptyItemFlag.Data), 0).Value)
+                    sn = Trim(.Cells(.GetLastNonEmptyRow(NonEmptyItemFlag.Data), .Columns("수진자명").Index).Value)
+                    st = Trim(.Cells(.GetLastNonEmptyRow(NonEmptyItemFlag.Data), .Columns("전화번호").Index).Value)
                 End If
             Else
                 .RowCount = 0
@@ -138,6 +141,8 @@ Public Class frm인적사항조회
 
         sCode = SqlStr(sCode, 0)
         sm = SqlStr(sm, 0)
+        sn = SqlStr(sn, 0)
+        st = SqlStr(st, 0)
         sql = " SELECT *, " _
             & "(SELECT CONCAT(bh_yuhyung, '|', IFNULL(bh_jongbl, ''), '|', IFNULL(bh_piboname, '')) " _
             & "FROM cs2002.bh WHERE bh_chart = wj_chart AND bh_chart = wj_chart ORDER BY bh_chymd DESC LIMIT 1) bhinfo " _
@@ -150,7 +155,7 @@ Public Class frm인적사항조회
             Case 1
                 If Trim(sCode) <> "" Then
                     If nextSeek Then
-                        sql += " AND wj_suname > '" & sCode & "' "
+                        sql += " AND (wj_suname > '" & sCode & "' OR (wj_suname = '" & sCode & "' AND wj_chart > '" & sm & "')) "
                     Else
                         sql += " AND wj_chart <> '' "
                         sql += " AND wj_suname LIKE '" & sCode & "%' "
@@ -159,7 +164,7 @@ Public Class frm인적사항조회
                 End If
 
                 sql += " GROUP BY wj_auto "
-                sql += " ORDER BY wj_suname ASC, wj_birthday ASC "
+                sql += " ORDER BY wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
 
@@ -177,7 +182,7 @@ Public Class frm인적사항조회
 
 
                 If nextSeek Then
-                    sql += " AND wj_chart > '" & sm & "' "
+                    sql += " AND (wj_suname > '" & sn & "' OR (wj_suname = '" & sn & "' AND wj_chart > '" & sm & "')) "
                 Else
                     sql += " AND wj_chart <> '' "
                 End If
@@ -188,7 +193,7 @@ Public Class frm인적사항조회
 
                 End If
 
-                sql += " ORDER BY LEFT(bhinfo, 2), wj_suname ASC, wj_birthday ASC, wj_chart ASC "
+                sql += " ORDER BY LEFT(bhinfo, 2), wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
 
@@ -197,7 +202,7 @@ Public Class frm인적사항조회
                     If nextSeek Then
 
                         sql += " GROUP BY wj_auto "
-                        sql += " HAVING SUBSTRING_INDEX(bhinfo, '|', -1) > '" & sCode & "' "
+                        sql += " HAVING (SUBSTRING_INDEX(bhinfo, '|', -1) > '" & sCode & "' OR (SUBSTRING_INDEX(bhinfo, '|', -1) = '" & sCode & "' AND (wj_suname > '" & sn & "' OR (wj_suname = '" & sn & "' AND wj_chart > '" & sm & "')))) "
 
                     Else
                         sql += " AND wj_chart <> '' "
@@ -209,14 +214,14 @@ Public Class frm인적사항조회
 
                 End If
 
-                sql += " ORDER BY SUBSTRING_INDEX(bhinfo, '|', -1) ASC, wj_birthday ASC "
+                sql += " ORDER BY SUBSTRING_INDEX(bhinfo, '|', -1) ASC, wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
 
             Case 4
                 If Trim(sCode) <> "" Then
                     If nextSeek Then
-                        sql += " AND wj_birthday > '" & Replace(sCode, "-", "") & "' "
+                        sql += " AND (wj_birthday > '" & Replace(sCode, "-", "") & "' OR (wj_birthday = '" & Replace(sCode, "-", "") & "' AND (wj_suname > '" & sn & "' OR (wj_suname = '" & sn & "' AND wj_chart > '" & sm & "')))) "
                     Else
                         sql += " AND wj_chart <> '' "
                         sql += " AND wj_birthday LIKE '" & Replace(sCode, "-", "") & "%' "
@@ -225,26 +230,27 @@ Public Class frm인적사항조회
                 End If
 
                 sql += " GROUP BY wj_auto "
-                sql += " ORDER BY wj_birthday ASC, wj_suname ASC "
+                sql += " ORDER BY wj_birthday ASC, wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
             Case 5
                 sCode = sCode?.Replace(".", "").Replace("-", "").Replace("/", "")
                 Dim sqlTel As String = "REPLACE(REPLACE(REPLACE(wj_tel, '.', ''), '-', ''), '/', '')"
                 Dim sqlHPTel As String = Replace(sqlTel, "wj_tel", "wj_hptel")
-                If Trim(sCode) <> "" Then
+                If nextSeek Then
+                    sql += " AND (wj_tel > '" & st & "' OR (wj_tel = '" & st & "' AND (wj_suname > '" & sn & "' OR (wj_suname = '" & sn & "' AND wj_chart > '" & sm & "')))) "
+                ElseIf Trim(sCode) <> "" Then
                     sql += $" AND (INSTR({sqlTel}, '{sCode}') > 0 or INSTR({sqlHPTel}, '" & sCode & "') > 0) "
                 End If
 
                 sql += " GROUP BY wj_auto "
-                sql += " ORDER BY wj_tel ASC, wj_suname ASC, wj_birthday ASC "
+                sql += " ORDER BY wj_tel ASC, wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
             Case 6
                 If Trim(sCode) <> "" Then
                     If nextSeek Then
-                        sql += " AND wj_fymd > '" & sCode & "' "
-                        sql += " AND wj_chart > '" & sm & "' "
+                        sql += " AND (wj_fymd > '" & sCode & "' OR (wj_fymd = '" & sCode & "' AND (wj_suname > '" & sn & "' OR (wj_suname = '" & sn & "' AND wj_chart > '" & sm & "')))) "
                     Else
                         sql += " AND wj_chart <> '' "
                         sql += " AND wj_fymd LIKE '" & sCode & "%' "
@@ -254,14 +260,13 @@ Public Class frm인적사항조회
                 End If
 
                 sql += " GROUP BY wj_auto "
-                sql += " ORDER BY wj_fymd ASC, wj_suname ASC, wj_birthday ASC "
+                sql += " ORDER BY wj_fymd ASC, wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
             Case 7
                 If Trim(sCode) <> "" Then
                     If nextSeek Then
-                        sql += " AND wj_lymd > '" & sCode & "' "
-                        sql += " AND wj_chart > '" & sm & "' "
+                        sql += " AND (wj_lymd < '" & sCode & "' OR (wj_lymd = '" & sCode & "' AND (wj_suname > '" & sn & "' OR (wj_suname = '" & sn & "' AND wj_chart > '" & sm & "')))) "
                     Else
                         sql += " AND wj_chart <> '' "
                         sql += " AND wj_lymd LIKE '" & sCode & "%' "
@@ -270,7 +275,7 @@ Public Class frm인적사항조회
                 End If
 
                 sql += " GROUP BY wj_auto "
-                sql += " ORDER BY wj_lymd DESC, wj_suname ASC, wj_birthday ASC, wj_chart ASC "
+                sql += " ORDER BY wj_lymd DESC, wj_suname ASC, wj_chart ASC "
                 sql += " LIMIT 500 "
 
 
