@@ -191,7 +191,10 @@ Public Class clsSeek
         Dim IbF As New frm입퇴원조회
         Dim IBRtn As Boolean = False
 
-        If FormActing("frm입퇴원조회") = True Then IbF.Dispose()
+        If FormActing("frm입퇴원조회") = True Then
+            IbF.Dispose()
+            Return IBRtn
+        End If
 
         ' Only 퇴원일자 is kept as a search kind; every other value becomes 통합.
         If Trim(Gubun) <> "퇴원일자" Then Gubun = "통합"
@@ -225,7 +228,10 @@ Public Class clsSeek
         Dim IBRtn As Boolean = False
         Dim FOR_FORM As Boolean = True
 
-        If FormActing("frm입퇴원조회") = True Then IbF.Dispose()
+        If FormActing("frm입퇴원조회") = True Then
+            IbF.Dispose()
+            Return IBRtn
+        End If
 
         If Trim(Gubun) <> "퇴원일자" Then Gubun = "통합"
 
@@ -448,10 +454,10 @@ Public Class clsSeek
         Catch ex As Exception
             If kimsF Is Nothing Then Exit Sub
 
-            ' After a failure the window is closed and the call starts over, repeating the lookup
-            ' for an open window.
+            ' After a failure the window is closed, and the call starts over only when an open
+            ' window was reused.
             kimsF.Close()
-            ShowKimsInfo(patStr)
+            If IsOpen Then ShowKimsInfo(patStr)
         End Try
 
     End Sub
@@ -487,7 +493,7 @@ Public Class clsSeek
         Catch ex As Exception
             If drugInfoForest Is Nothing Then Exit Sub
             drugInfoForest.Close()
-            ShowDrugInfo(patStr, medStr, autoPrint)
+            If Not autoPrint AndAlso druginfoF IsNot Nothing Then ShowDrugInfo(patStr, medStr, autoPrint)
         End Try
     End Sub
 
@@ -576,7 +582,10 @@ Public Class clsSeek
 
         Dim JangF As New frm진료차트조회
 
-        If FormActing("frm진료차트조회") Then JangF.Dispose()
+        If FormActing("frm진료차트조회") Then
+            JangF.Dispose()
+            Return False
+        End If
 
         Dim JnRtn As Boolean = False
 
