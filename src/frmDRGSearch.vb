@@ -73,6 +73,7 @@ Public Class frmDRGSearch
     End Sub
 
     Private Sub sprDRG_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprDRG.CellDoubleClick
+        If e.ColumnHeader = True OrElse Sv.RowCount = 0 Then Exit Sub
         ' The code comes from the active row, not from e.Row.
         Dim iRow As Integer = Sv.ActiveRowIndex
         Dim ncode As String = CellX(Sv, iRow, "DRG코드").Value
