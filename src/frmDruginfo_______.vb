@@ -33,7 +33,7 @@ Public Class frmDruginfo의약품정보조회
 
     End Sub
 
-    Public Sub DrugInfo()
+    Public Async Sub DrugInfo()
         ' DrugIndexSeeK returns 8 when no option is checked, which falls to Case Else, so nothing
         ' loads.
         Dim TvIndex As Integer = DrugIndexSeeK()
@@ -67,8 +67,8 @@ Public Class frmDruginfo의약품정보조회
         ' parameter.
         Dim SearchStr As String = "?type=" + searchType + "&key=" + Yoyangkiho + "&pcode=" + ycode + "&ckey=YOUR_CKEY"
         OptionEnabled(False)
-        DrugInfoCallWeb(SearchStr)
-        OptionEnabled(True)
+        Await DrugInfoCallWebAsync(SearchStr, False)
+        If Not Me.IsDisposed Then OptionEnabled(True)
     End Sub
 
     Private Function DrugIndexSeeK() As Integer
@@ -113,6 +113,10 @@ Public Class frmDruginfo의약품정보조회
     End Sub
 
     Public Async Sub DrugInfoCallWeb(urlStr As String, Optional autoPrint As Boolean = False)
+        Await DrugInfoCallWebAsync(urlStr, autoPrint)
+    End Sub
+
+    Private Async Function DrugInfoCallWebAsync(urlStr As String, autoPrint As Boolean) As Task
         Try
             ' urlStr is expected to start with "?", so it is appended as the query string.
             Dim url As String = "https://plus.druginfo.co.kr/" & urlStr
@@ -124,7 +128,7 @@ Public Class frmDruginfo의약품정보조회
         Catch ex As Exception
             Me.Close()
         End Try
-    End Sub
+    End Function
 
     Public Async Sub CsMediCallWeb(urlStr As String, Optional autoPrint As Boolean = False)
         Try
