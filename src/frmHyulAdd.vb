@@ -197,7 +197,7 @@ Public Class frmHyulAdd
         ' the single point directly.
         Dim hy = CType(sv.Cells(e.Row, 1).Tag, HhyModel)
 
-        If hy.index = "" Then Exit Sub
+        If hy Is Nothing OrElse hy.index = "" Then Exit Sub
         If hy.index = "1" Then
             cont.HySubInsert(hy.code)
         Else
