@@ -110,9 +110,9 @@ Public Class frmHyulList
 
         myTable = pelnodexModCommon.modCommon.My_SELECT(pelnodexModCommon.modCommon.myCon, mySql, pelnodexModCommon.modCommon.WSREC.DBDir)
 
-        ' With no rows the function returns before the grid is cleared, so the previous grid stays
-        ' on screen.
+        ' With no rows the grid is cleared and the function returns.
         If myTable.Rows.Count = 0 Then
+            spr_Hy.Sheets(0).RowCount = 0
             myTable = Nothing
             hyhList = False
             Exit Function
@@ -293,8 +293,7 @@ Public Class frmHyulList
         KorArg = Split(seekCode, " ")
         '
         For Ko0 = 0 To UBound(KorArg)
-            ' One word shorter than 2 characters cancels the whole search, including any empty
-            ' word left by repeated spaces.
+            ' One word shorter than 2 characters cancels the whole search.
             If Len(KorArg(Ko0)) < 2 Then
                 MsgBox("경혈은 2자 이상입력하세요.!!", MsgBoxStyle.Information, "예 제 상 사 (주)")
                 Exit Sub
@@ -336,7 +335,7 @@ Public Class frmHyulList
                     ' typed by the user act as patterns. Exit For stops at the first match, so
                     ' each word checks at most one point per group. Within a row, the left column
                     ' is tried first.
-                    If UCase(Trim(tCell.Caption)) Like UCase(hyName) & "*" Then
+                    If NameLike(tCell.Caption, hyName) Then
                         .Sheets(0).Cells(ToRow, Col1).Value = True
                         .Sheets(0).Cells(ToRow, Col1).ForeColor = System.Drawing.Color.Magenta
                         Exit For
@@ -344,7 +343,7 @@ Public Class frmHyulList
                 End If
                 tCell = .Sheets(0).Cells(ToRow, Col2).CellType
                 If tCell IsNot Nothing Then
-                    If UCase(Trim(tCell.Caption)) Like UCase(hyName) & "*" Then
+                    If NameLike(tCell.Caption, hyName) Then
                         .Sheets(0).Cells(ToRow, Col2).Value = True
                         .Sheets(0).Cells(ToRow, Col2).ForeColor = System.Drawing.Color.Magenta
                         Exit For
@@ -354,6 +353,14 @@ Public Class frmHyulList
         End With
 
     End Sub
+
+    Private Shared Function NameLike(ByVal caption As String, ByVal hyName As String) As Boolean
+        Try
+            Return UCase(Trim(caption)) Like UCase(hyName) & "*"
+        Catch ex As ArgumentException
+            Return False
+        End Try
+    End Function
 
 #Region "--------------------------------------이벤트-------------------------------------------"
     Private Sub chk_All_CheckedChanged(sender As Object, e As EventArgs) Handles chk_All.CheckedChanged
@@ -461,9 +468,11 @@ Public Class frmHyulList
         Dim seekCode As String
         Select Case e.KeyCode
             Case Keys.Enter
-                ' Replace makes a single pass, so three spaces in a row become two. Split then
-                ' yields an empty word, which hyulSeek rejects.
+                ' Replace is repeated until no double space remains, so Split yields no empty word.
                 seekCode = Replace(Trim(txt_Seek.Text), "  ", " ")
+                Do While InStr(seekCode, "  ") > 0
+                    seekCode = Replace(seekCode, "  ", " ")
+                Loop
                 If Not Trim(seekCode) = "" Then
                     hyulSeek(seekCode)
                 End If
