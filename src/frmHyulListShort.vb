@@ -295,18 +295,20 @@ NextLoop:
     Private Sub spr_Hy_CellClick(sender As Object, e As CellClickEventArgs) Handles spr_Hy.CellClick
         Dim rowIndex As Integer
         Dim colIndex As Integer
-        rowIndex = spr_Hy.Sheets(0).ActiveRowIndex
-        colIndex = spr_Hy.Sheets(0).ActiveColumnIndex
-        If spr_Hy.Sheets(0).RowCount < 1 Then Exit Sub
-        Select Case spr_Hy.Sheets(0).ActiveColumnIndex
+        rowIndex = e.Row
+        colIndex = e.Column
+        If spr_Hy.Sheets(0).RowCount < 1 OrElse e.ColumnHeader OrElse e.RowHeader Then Exit Sub
+        Select Case colIndex
             ' Recolours the checked state of checkbox columns only; code columns are left
             ' unchanged.
             Case 0, 2, 4, 6, 8, 10, 12, 14, 16, 18, 20, 22
-                If spr_Hy.Sheets(0).Cells(rowIndex, colIndex).Value = True Then
-                    spr_Hy.Sheets(0).Cells(rowIndex, colIndex).ForeColor = Color.Magenta
-                Else
-                    spr_Hy.Sheets(0).Cells(rowIndex, colIndex).ForeColor = Color.Black
-                End If
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     If spr_Hy.Sheets(0).Cells(rowIndex, colIndex).Value = True Then
+                                                         spr_Hy.Sheets(0).Cells(rowIndex, colIndex).ForeColor = Color.Magenta
+                                                     Else
+                                                         spr_Hy.Sheets(0).Cells(rowIndex, colIndex).ForeColor = Color.Black
+                                                     End If
+                                                 End Sub))
         End Select
     End Sub
 
