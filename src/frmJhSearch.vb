@@ -163,6 +163,7 @@ Public Class frmJhSearch
         sprJh.Sheets(0).RowCount = 100
         '
         If JhRead(strGubun) = False Then
+            sprJh.Sheets(0).RowCount = 0
             Msg("자료가 없습니다.!!!", MessageBoxButtons.OK, 1, "")
             sender.Focus()
             sender.SelectAll()
