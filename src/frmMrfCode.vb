@@ -72,6 +72,7 @@ Public Class MrFormList
         ' mrfCode stays Nothing when the dialog closes without a double-click, yet Show still
         ' returns True, so callers must check the code itself.
         mrfCode = frm.mrfCode
+        frm.Dispose()
         Return True
     End Function
 
