@@ -28,6 +28,8 @@ Public Class frmWjBunryu
     End Sub
 
     Private Sub frmWjBunryu_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Timer.Stop()
+        Timer.Dispose()
         MyBase.Dispose()
     End Sub
 
