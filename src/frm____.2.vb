@@ -120,11 +120,12 @@ Public Class frm성분조회
         Select Case sender.Name
             ' These Gubun strings must match those tested in SungDataQuery. A code search
             ' re-enables paging.
-            Case txtCode.Name : Gubun = "코드" : TopEndCheck = False
-            Case txtMyung.Name : Gubun = "명칭" : TopEndCheck = True
+            Case txtCode.Name : Gubun = "코드"
+            Case txtMyung.Name : Gubun = "명칭"
         End Select
         Dim Code As String = Trim(sender.Text)
         If e.KeyCode = Keys.Enter Then
+            TopEndCheck = (Gubun = "명칭")
             If SungDataQuery(Gubun, Code) = False Then
                 MessageBoxEx.Show("등록된 데이터가 없습니다.!!!", "예 제 회 사 (주)", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 sender.Focus()
