@@ -77,6 +77,7 @@ Public Class frm경혈조회
 
     Private Sub SprEvent()
         With sprHy.ActiveSheet
+            If .RowCount = 0 Then Exit Sub
             P_hy.Code = Trim(.Cells(.ActiveRowIndex, 0).Value)
             P_hy.Myung = Trim(.Cells(.ActiveRowIndex, 1).Value)
         End With
@@ -104,6 +105,7 @@ Public Class frm경혈조회
     End Sub
 
     Private Sub sprHy_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprHy.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         SprEvent()
     End Sub
 
