@@ -28,6 +28,7 @@ Public Class frm약수가조회
     Private SaveCode As String = ""
     Public nonMessage As Boolean
     Private limitCnt As Integer
+    Private Drawing As Boolean
 
     Public Sub New()
         ' This call is required by the designer.
@@ -66,6 +67,7 @@ Public Class frm약수가조회
         Dim Row As Integer = limitCnt
         Dim ssView As FarPoint.Win.Spread.SheetView
 
+        Drawing = True
         Try
             ssView = sprYs.ActiveSheet
             ssView.RowCount = (RowCnt + limitCnt)
@@ -101,6 +103,7 @@ Public Class frm약수가조회
         Catch
         End Try
 
+        Drawing = False
         ' Clears the page state so the next YsRead starts from a fresh table.
         RowCnt = 0
         DblClickCheck = False
@@ -222,6 +225,7 @@ Public Class frm약수가조회
             txtBox = CType(sender, DevComponents.DotNetBar.Controls.TextBoxX)
 
             If txtBox.Text = "" Then Exit Sub
+            If Drawing Then Exit Sub
             If txtBox.Name.ToString = "txtCode" Then
                 If IsNumeric(txtCode.Text) Then
                     ' Pads numeric input for the code comparison, for example "123" becomes
@@ -365,7 +369,7 @@ Public Class frm약수가조회
 
     Private Sub sprYs_TopChange(sender As Object, e As FarPoint.Win.Spread.TopChangeEventArgs) Handles sprYs.TopChange
         Dim sv = Me.sprYs.Sheets(0)
-        If e.OldTop < e.NewTop Then
+        If e.OldTop < e.NewTop AndAlso Not Drawing Then
             Dim searchVariable As String = ""
             ' Fetches the next page once scrolling down brings the top row within 50 rows of the
             ' end. For example, with 5000 rows and NewTop 4960, 5000-1-4960 = 39.
