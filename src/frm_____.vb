@@ -668,9 +668,11 @@ Public Class frm입퇴원조회
     End Sub
 
     ''' <summary>
-    ''' Any key on the grid, not only Enter, returns the active row and closes the form.
+    ''' Enter on the grid returns the active row and closes the form.
     ''' </summary>
     Private Sub sprIt_KeyDown(sender As Object, e As KeyEventArgs) Handles sprIt.KeyDown
+
+        If e.KeyCode <> Keys.Enter Then Exit Sub
 
         If forform = True Then
             Call SprEvent2()
