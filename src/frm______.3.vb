@@ -177,9 +177,9 @@ Public Class frm제약회사조회
         Dim strFind As String = Trim(sender.Text)
         Dim strSender As Object
 
-        ' KeyDown fires before the key's character reaches the box, so the first key pressed in an
-        ' empty box, Enter or not, reloads the full list in the current mode.
-        If strFind = "" Then
+        ' KeyDown fires before the key's character reaches the box, so Enter pressed in an
+        ' empty box reloads the full list in the current mode.
+        If strFind = "" AndAlso e.KeyCode = Keys.Enter Then
             If _SearchGm = False Then
                 Call GMSearch("", "", "")
             Else
