@@ -54,7 +54,7 @@ Public Class frm분류코드조회
 
         If dt.Rows.Count > 0 Then
             If cmbGubun.Text = "" Then
-                br_code = Mid(dt.Rows(0).Item(0), 3) & "  " & dt.Rows(0).Item(1)
+                br_code = Mid(dt.Rows(0).Item(0) & "", 3, 2) & " " & dt.Rows(0).Item(1)
             Else
                 br_code = cmbGubun.Text
             End If
@@ -83,9 +83,11 @@ Public Class frm분류코드조회
         ' br_or_hbr is used as the table name without escaping, so it must hold a real table name.
         Sql = " SELECT * FROM " & br_or_hbr
         Sql += " WHERE LEFT(br_code,2) = '" & SqlText(Gubun) & "' "
-        ' This applies to every search, including name searches. The compare is on strings: an
+        ' This applies only to code searches. The compare is on strings: an
         ' empty box matches all rows, and "1" matches "10" but not "05".
-        Sql += " AND MID(br_code, 3, 2) >= '" & SqlText(brcode) & "' "
+        If SearchGubun = "코드" Then
+            Sql += " AND MID(br_code, 3, 2) >= '" & SqlText(brcode) & "' "
+        End If
         If SearchGubun = "코드" Then '검색조건 코드
             Sql += " AND MID(br_code, 3, 2) >= '" & SqlText(Value) & "' "
         ElseIf SearchGubun = "명칭" Then '검색조건 명칭
