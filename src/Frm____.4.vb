@@ -97,6 +97,7 @@ Public Class Frm환자조회
     End Sub
 
     Private Sub sprWj_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprWj.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         SelectChart()
     End Sub
 

@@ -42,6 +42,7 @@ Public Class Frm약속코드조회
     End Sub
 
     Private Sub spr_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles spr.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
 
         CallBackModel()
 

@@ -190,6 +190,7 @@ Public Class frmHyulAdd
     End Sub
 
     Private Sub sprHy_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprHy.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         Dim sv = sprHy.ActiveSheet
         If sv.RowCount = 0 Then Exit Sub
         ' The model is stored in the column 1 tag by both ViewData_Base and ViewData_Group. An

@@ -37,6 +37,7 @@ Public Class frmMRDicSeek
     End Sub
 
     Private Sub sprMRDic_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprMRDic.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         SpreadEvent()
     End Sub
     Private Sub SpreadEvent()

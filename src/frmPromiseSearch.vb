@@ -100,6 +100,7 @@ Public Class frmPromiseSearch
     End Sub
 
     Private Sub sprJin_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprJin.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         Call SprEvent()
     End Sub
 

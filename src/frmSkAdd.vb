@@ -152,6 +152,7 @@ Public Class frmSkAdd
     End Sub
 
     Private Sub spr_SK_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles spr_SK.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         ' Rows with an empty name are ignored even though the code is read from column 0; the
         ' active row is used, not e.Row.
         If spr_SK_Sheet1.RowCount < 1 OrElse spr_SK_Sheet1.Cells(spr_SK_Sheet1.ActiveRowIndex, 1).Value = "" Then Exit Sub

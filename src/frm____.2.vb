@@ -156,6 +156,7 @@ Public Class frm성분조회
 
 
     Private Sub sprSung_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprSung.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         SprEvent()
     End Sub
 

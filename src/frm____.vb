@@ -140,6 +140,7 @@ Public Class frm묶음조회
     End Sub
 
     Private Sub sprMc_CellDoubleClick(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprMc.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         Call SprEvent()
     End Sub
 

@@ -214,6 +214,7 @@ Public Class frm진료차트조회
     End Sub
 
     Private Sub sprJr_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprJr.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         Call SprEvent()
     End Sub
 

@@ -109,6 +109,7 @@ Public Class frm비급여코드조회
         ListLoad = True
     End Function
     Private Sub sprSeek_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprSeek.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         Dim setCode As String
 
         With sprSeek.ActiveSheet

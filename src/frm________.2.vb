@@ -177,6 +177,7 @@ Public Class frm병실입원환자조회
     End Sub
 
     Private Sub sprBs_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprBs.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         sprEvent()
     End Sub
 
