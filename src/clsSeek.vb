@@ -30,6 +30,7 @@ Public Class clsSeek
         ' function returns True either way.
         Dim controller As New AddressSearchController(view, repo, searchSetting, Sub(addr) Pt = addr)
         view.ShowDialog()
+        view.Dispose()
 
         ' 선택된 주소를 가져옵니다.
         RGubun = Pt.Gubun
@@ -744,6 +745,7 @@ Public Class clsSeek
         End Select
 
         soF.ShowDialog()
+        soF.Dispose()
 
     End Sub
     Public Function SoSearch2(ByVal gubun As String, Optional ByVal hanbang As Boolean = False) As SoModel
@@ -819,6 +821,7 @@ Public Class clsSeek
             ' Code and Myung are overwritten from the form even when no rows were read.
             Code = .RECODE
             Myung = .REMYUNG
+            .Dispose()
         End With
     End Function
 
@@ -925,6 +928,7 @@ Public Class clsSeek
 
             FindCode = .FindCode
             FindName = .FindName
+            .Dispose()
 
         End With
 
@@ -964,6 +968,7 @@ Public Class clsSeek
         ' With DialogShow False the window opens modeless and this method returns right away.
         If DialogShow Then
             P.ShowDialog()
+            P.Dispose()
         Else
             P.Show()
         End If
@@ -1152,6 +1157,7 @@ Public Class clsSeek
             ' input above.
             Code = .P_hy.Code
             Myung = .P_hy.Myung
+            .Dispose()
 
         End With
 
@@ -1177,6 +1183,7 @@ Public Class clsSeek
                 hyCodes = .hyCodes
                 hyNames = .hyNames
             End If
+            .Dispose()
 
         End With
         hyLst = Nothing
@@ -1202,6 +1209,7 @@ Public Class clsSeek
                 hyCodes = .hyCodes
                 hyNames = .hyNames
             End If
+            .Dispose()
 
         End With
     End Function
@@ -1224,6 +1232,7 @@ Public Class clsSeek
             If skAdd Then
                 skCodes = .skCodes
             End If
+            .Dispose()
 
         End With
         skAddF = Nothing
@@ -1242,6 +1251,7 @@ Public Class clsSeek
             .ShowDialog()
 
             If hyContord.HyAdded Then hyCodes = hyContord.HyCodes
+            .Dispose()
         End With
 
         Return hyContord.HyAdded
