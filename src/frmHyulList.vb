@@ -354,7 +354,7 @@ Public Class frmHyulList
 
     End Sub
 
-    Private Shared Function NameLike(ByVal caption As String, ByVal hyName As String) As Boolean
+    Friend Shared Function NameLike(ByVal caption As String, ByVal hyName As String) As Boolean
         Try
             Return UCase(Trim(caption)) Like UCase(hyName) & "*"
         Catch ex As ArgumentException

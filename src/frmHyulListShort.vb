@@ -136,12 +136,12 @@ SEEKNEXT:
         Dim hc As CheckBoxCellType
         For Row = 0 To spr_Hy.Sheets(0).RowCount - 1
             hc = spr_Hy.Sheets(0).Cells(Row, Col1).CellType
-            If hc IsNot Nothing AndAlso UCase(Trim(hc.Caption)) Like UCase(hyName) + "*" Then
+            If hc IsNot Nothing AndAlso frmHyulList.NameLike(hc.Caption, hyName) Then
                 spr_Hy.Sheets(0).Cells(Row, Col1).Value = True
                 Exit Sub
             End If
             hc = spr_Hy.Sheets(0).Cells(Row, Col2).CellType
-            If hc IsNot Nothing AndAlso UCase(Trim(hc.Caption)) Like UCase(hyName) + "*" Then
+            If hc IsNot Nothing AndAlso frmHyulList.NameLike(hc.Caption, hyName) Then
                 spr_Hy.Sheets(0).Cells(Row, Col2).Value = True
                 Exit Sub
             End If
@@ -223,6 +223,9 @@ SEEKNEXT:
         Select Case e.KeyCode
             Case Keys.Enter
                 seekCode = Replace(Trim(txt_Seek.Text), "  ", " ")
+                Do While InStr(seekCode, "  ") > 0
+                    seekCode = Replace(seekCode, "  ", " ")
+                Loop
                 If Trim(seekCode) = "" Then
                 Else
                     Call hyulSeek(seekCode)
