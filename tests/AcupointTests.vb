@@ -90,6 +90,25 @@ Public Class AcupointTests
     End Sub
 
     <Fact>
+    Public Sub HyulListSeekSearchTakesRunsOfSpacesAndAnUnclosedBracket()
+        TestSupport.Host()
+        Rows()
+        Dim codes = "", names = "", seen As New List(Of String)
+        Dim boxes = TestSupport.Answering(seen)
+        TestSupport.WhenShown(Of frmHyulList)(
+            Sub(f)
+                Dim txt = Ctl(Of Control)(f, "txt_Seek")
+                txt.Text = "p3t백회   p3t["
+                TestSupport.Press(txt, Keys.Enter)
+                Ctl(Of Button)(f, "btn_Add").PerformClick()
+            End Sub)
+        Assert.True(New clsSeek().hyulListSeek(WSREC, myCon, "P3TYS", codes, names))
+        boxes.Stop()
+        Assert.Empty(seen)
+        Assert.Equal("P3T03", codes)
+    End Sub
+
+    <Fact>
     Public Sub HyulListSeekExpandsACompoundPointIntoItsSubPoints()
         TestSupport.Host()
         Rows()
@@ -151,6 +170,23 @@ Public Class AcupointTests
         TestSupport.WhenShown(Of frmHyulAdd)(Sub(f) Ctl(Of Button)(f, "cmdExit").PerformClick())
         Assert.False(New clsSeek().hyulAdd(WSREC, myCon, "P3TYS", codes))
         Assert.Equal("", codes)
+    End Sub
+
+    <Fact>
+    Public Sub HyulAddIgnoresADoubleClickOnAGroupRow()
+        TestSupport.Host()
+        Rows()
+        Dim codes = "x", gathered = ""
+        TestSupport.WhenShown(Of frmHyulAdd)(
+            Sub(f)
+                Dim spr = Ctl(Of FpSpread)(f, "sprHy")
+                spr.ActiveSheetIndex = 3                                ' 분류별: row 0 is a group
+                TestSupport.DoubleClickCell(spr, 0, 1)
+                gathered = Ctl(Of FpSpread)(f, "sprCode").ActiveSheet.RowCount & "," & f.Visible
+                Ctl(Of Button)(f, "cmdExit").PerformClick()
+            End Sub)
+        Assert.False(New clsSeek().hyulAdd(WSREC, myCon, "P3TYS", codes))
+        Assert.Equal("0,True", gathered)
     End Sub
 
     <Fact>

@@ -61,6 +61,21 @@ Public Class AdmissionCodeTests
     End Sub
 
     <Fact>
+    Public Sub IbSearchStaysOpenOnArrowKeysInTheGrid()
+        TestSupport.Host() : AdmissionRows()
+        Dim code = "77449901", stillOpen = False
+        TestSupport.WhenShown(Of frm입퇴원조회)(
+            Sub(f)
+                TestSupport.Press(Ctl(Of FpSpread)(f, "sprIt"), Keys.Down)
+                stillOpen = f.Visible
+                Ctl(Of Button)(f, "cmdExit").PerformClick()
+            End Sub)
+        Call New clsSeek().IbSearch(WSREC, WKSREC, myCon, "0", "통합", code)
+        Assert.True(stillOpen)
+        Assert.Equal("", code)
+    End Sub
+
+    <Fact>
     Public Sub IbSearchKeepsOnlyTheDischargeDateKindAndGuessesAnyOtherFromTheText()
         TestSupport.Host() : AdmissionRows()
         Dim seen As New List(Of String), code = "20260305"

@@ -103,6 +103,20 @@ Public Class InstitutionTests
         Dim code = "", myung = ""
         Assert.True(New clsSeek().JHsearch(WSREC, myCon, "", code, myung))
         Assert.Equal({"94610002", "Q4B사업장 둘"}, {code, myung})
+
+        ' A search that finds nothing leaves no blank rows to pick: Enter keeps the dialog open.
+        Dim seen As New List(Of String), stillOpen = False
+        Dim boxes = Answering(seen)
+        WhenShown(Of frmJhSearch)(Sub(f)
+                                      Search(f, "txtKiho", "94619999")
+                                      Press(Ctl(Of FpSpread)(f, "sprJh"), Keys.Enter)
+                                      stillOpen = f.Visible
+                                      Click(f, "cmdExit")
+                                  End Sub)
+        Assert.True(New clsSeek().JHsearch(WSREC, myCon, "", code, myung))
+        boxes.Stop()
+        Assert.True(stillOpen)
+        Assert.Equal({"자료가 없습니다.!!!"}, seen.ToArray())
     End Sub
 
     <Fact>

@@ -14,7 +14,7 @@ Public Class PatientAddressTests
     Private Shared Sub AddressRows()
         TestSupport.Sql("clinic", "DELETE FROM pt WHERE pt_post LIKE '991%'; INSERT INTO pt (pt_post, pt_no, pt_myung, pt_yakching, pt_ri, pt_apt, pt_doseo) VALUES
             ('99101', '1', '서울 피원구 피원동', '피원동 피원아파트', '피원동', '피원아파트', '12-3'), ('99103', '2', '피투동', '피투동', '피투동', '피투빌라', '7')")
-        TestSupport.Sql("post", "DELETE FROM post510 WHERE pt_post LIKE '991%'; INSERT INTO post510 (pt_post, pt_seq, pt_yakching, pt_bunji) VALUES ('99102', '1', '피원로', '45')")
+        TestSupport.Sql("post", "DELETE FROM post510 WHERE pt_post LIKE '991%'; INSERT INTO post510 (pt_post, pt_seq, pt_yakching, pt_bunji) VALUES ('99102', '1', '피원로', '45'), ('99104', '1', '피사로', '45-2')")
     End Sub
 
     Private Shared Sub PatientRows()
@@ -61,6 +61,8 @@ Public Class PatientAddressTests
         Assert.Equal("45", doro("45 피원로").Single().Bunji)
         Assert.Equal("99102", doro("99102").Single().Post)
         Assert.Empty(doro("피원로 46"))
+        ' The road-address API hands back the whole building number, sub-number included.
+        Assert.Equal("45-2", Task.Run(Function() repo.GetDoroAddressesFromAPI("피사로", Nothing)).Result.Single().Bunji)
         ' idx 1 (no caller) tries every word on any of its four columns.
         Dim q = GetType(AddressRepository).GetMethod("MakeQuery", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(repo, {New String() {"a"}, 1})
         Assert.Matches("pt_dong LIKE '%a%'\s*\) OR \(\s*pt_doro .*OR \(\s*pt_yakching .*OR \(\s*pt_apt ", CStr(q))
