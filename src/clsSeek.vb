@@ -472,28 +472,28 @@ Public Class clsSeek
     Private Sub ShowDrugInfo(patStr As String, medStr As String, Optional autoPrint As Boolean = False)
         Dim formName = "frmDruginfo의약품정보조회"
         Dim druginfoF = Application.OpenForms(formName)
-        Dim drugInfoForest As frmDruginfo의약품정보조회 = Nothing
+        Dim drugInfoForm As frmDruginfo의약품정보조회 = Nothing
 
         Try
             Dim IsOpen = False
             ' With autoPrint a fresh form is always used and never shown or activated; only
             ' interactive calls reuse the open window.
             If Not autoPrint AndAlso druginfoF IsNot Nothing Then
-                drugInfoForest = druginfoF
+                drugInfoForm = druginfoF
                 IsOpen = True
             Else
-                drugInfoForest = New frmDruginfo의약품정보조회
+                drugInfoForm = New frmDruginfo의약품정보조회
             End If
 
-            drugInfoForest.DrugInfoCallWeb(patStr & medStr, autoPrint)
+            drugInfoForm.DrugInfoCallWeb(patStr & medStr, autoPrint)
 
             If Not autoPrint Then
-                If IsOpen Then drugInfoForest.Activate() Else drugInfoForest.Show()
+                If IsOpen Then drugInfoForm.Activate() Else drugInfoForm.Show()
             End If
 
         Catch ex As Exception
-            If drugInfoForest Is Nothing Then Exit Sub
-            drugInfoForest.Close()
+            If drugInfoForm Is Nothing Then Exit Sub
+            drugInfoForm.Close()
             If Not autoPrint AndAlso druginfoF IsNot Nothing Then ShowDrugInfo(patStr, medStr, autoPrint)
         End Try
     End Sub
@@ -502,27 +502,27 @@ Public Class clsSeek
 
         Dim formName = "frmDruginfo의약품정보조회"
         Dim druginfoF = Application.OpenForms(formName)
-        Dim drugInfoForest As frmDruginfo의약품정보조회 = Nothing
+        Dim drugInfoForm As frmDruginfo의약품정보조회 = Nothing
 
         Try
             Dim IsOpen = False
             If Not autoPrint AndAlso druginfoF IsNot Nothing Then
-                drugInfoForest = druginfoF
+                drugInfoForm = druginfoF
                 IsOpen = True
             Else
-                drugInfoForest = New frmDruginfo의약품정보조회
+                drugInfoForm = New frmDruginfo의약품정보조회
             End If
 
-            drugInfoForest.Text = name
+            drugInfoForm.Text = name
 
-            drugInfoForest.CsMediCallWeb(url, autoPrint)
+            drugInfoForm.CsMediCallWeb(url, autoPrint)
             If Not autoPrint Then
-                If IsOpen Then drugInfoForest.Activate() Else drugInfoForest.Show()
+                If IsOpen Then drugInfoForm.Activate() Else drugInfoForm.Show()
             End If
         Catch ex As Exception
             ' Unlike ShowDrugInfo, a failure here is not retried; the form is closed and the call
             ' ends.
-            drugInfoForest?.Close()
+            drugInfoForm?.Close()
             Exit Sub
         End Try
 
@@ -1244,17 +1244,17 @@ Public Class clsSeek
         ' Cleared first so it is empty when nothing is added.
         hyCodes = ""
         Dim hyulAddF As New frmHyulAdd
-        Dim hyContord = New HyulAddController(hyulAddF, ysCode)
+        Dim hyController = New HyulAddController(hyulAddF, ysCode)
 
         With hyulAddF
             .StartPosition = FormStartPosition.CenterParent
             .ShowDialog()
 
-            If hyContord.HyAdded Then hyCodes = hyContord.HyCodes
+            If hyController.HyAdded Then hyCodes = hyController.HyCodes
             .Dispose()
         End With
 
-        Return hyContord.HyAdded
+        Return hyController.HyAdded
 
     End Function
     
@@ -1487,18 +1487,18 @@ Public Class clsSeek
                 End If
 
             Case "2"
-                Dim drugInfoForest As New frmDruginfo의약품정보조회
+                Dim drugInfoForm As New frmDruginfo의약품정보조회
                 Dim IsOpen = False
                 ' An open window is found by name and reused, so only one instance is shown.
                 For Each item In Application.OpenForms
                     If item.Name = "frmDruginfo의약품정보조회" Then
-                        drugInfoForest = CType(item, frmDruginfo의약품정보조회)
+                        drugInfoForm = CType(item, frmDruginfo의약품정보조회)
                         IsOpen = True
                         Exit For
                     End If
                 Next
 
-                With drugInfoForest
+                With drugInfoForm
                     .Yoyangkiho = yKiho
                     .ycode = syCode
                     If IsOpen Then
