@@ -83,12 +83,10 @@ Public Class frm분류코드조회
         ' br_or_hbr is used as the table name without escaping, so it must hold a real table name.
         Sql = " SELECT * FROM " & br_or_hbr
         Sql += " WHERE LEFT(br_code,2) = '" & SqlText(Gubun) & "' "
-        ' This applies only to code searches. The compare is on strings: an
-        ' empty box matches all rows, and "1" matches "10" but not "05".
-        If SearchGubun = "코드" Then
-            Sql += " AND MID(br_code, 3, 2) >= '" & SqlText(brcode) & "' "
-        End If
         If SearchGubun = "코드" Then '검색조건 코드
+            ' The code box filters code searches only. The compare is on strings: an
+            ' empty box matches all rows, and "1" matches "10" but not "05".
+            Sql += " AND MID(br_code, 3, 2) >= '" & SqlText(brcode) & "' "
             Sql += " AND MID(br_code, 3, 2) >= '" & SqlText(Value) & "' "
         ElseIf SearchGubun = "명칭" Then '검색조건 명칭
             Sql += " AND br_myung LIKE '%" & SqlText(Value) & "%'"
