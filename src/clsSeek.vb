@@ -473,9 +473,9 @@ Public Class clsSeek
         Dim formName = "frmDruginfo의약품정보조회"
         Dim druginfoF = Application.OpenForms(formName)
         Dim drugInfoForm As frmDruginfo의약품정보조회 = Nothing
+        Dim IsOpen = False
 
         Try
-            Dim IsOpen = False
             ' With autoPrint a fresh form is always used and never shown or activated; only
             ' interactive calls reuse the open window.
             If Not autoPrint AndAlso druginfoF IsNot Nothing Then
@@ -494,7 +494,7 @@ Public Class clsSeek
         Catch ex As Exception
             If drugInfoForm Is Nothing Then Exit Sub
             drugInfoForm.Close()
-            If Not autoPrint AndAlso druginfoF IsNot Nothing Then ShowDrugInfo(patStr, medStr, autoPrint)
+            If IsOpen Then ShowDrugInfo(patStr, medStr, autoPrint)
         End Try
     End Sub
 
