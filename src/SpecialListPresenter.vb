@@ -26,9 +26,6 @@ Public Class SpecialListPresenter
 	End Sub
 
 	Private Sub DisplayList()
-		' Print and Excel titles use the month read here, when the list was last displayed.
-		_searchedDate = _view.SearchDate
-
 		' Before any search there is nothing to filter, so the view is only cleared.
 		If _scList Is Nothing Then
 			_view.Clear()
@@ -65,6 +62,9 @@ Public Class SpecialListPresenter
 	Private Sub OnSearched()
 		Dim rp As SpecialListRepository = New SpecialListRepository(_view.Saup)
 		Dim jsRp As JsRepository = New JsRepository(_view.Saup)
+
+		' Print and Excel titles use the month read here, the month of the listed data.
+		_searchedDate = _view.SearchDate
 
 		If _view.Weibgu = "1" Then
 			_scList = rp.GetIbModels(_view.SearchDate.Year, _view.SearchDate.Month)

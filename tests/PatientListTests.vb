@@ -83,6 +83,15 @@ Public Class PatientListTests
         rg.EditValue = "전체"
         seen("전체") = String.Join(",", Mine(spr, "차트번호"))
         seen("codes") = String.Join(",", Enumerable.Range(0, spr.ActiveSheet.RowCount).Select(Function(i) Text(spr, i, "상병코드")).Where(Function(x) x.StartsWith("P2B")))
+        ' Another month is picked and the filter changed, with no search: the print keeps the listed month.
+        Ctl(Of DevExpress.XtraEditors.DateEdit)(f, "dteYm").EditValue = month.AddMonths(1)
+        rg.EditValue = "미입력"
+        Dim shut As New Timer With {.Interval = 100}
+        AddHandler shut.Tick, Sub() Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible AndAlso x.Text.EndsWith("미리 보기")).ToList().ForEach(Sub(x) x.Close())
+        shut.Start()
+        Ctl(Of Button)(f, "btnPrint").PerformClick()
+        shut.Stop()
+        seen("title") = spr.ActiveSheet.PrintInfo.JobName
         Ctl(Of Button)(f, "btnExit").PerformClick()
         Return seen
     End Function
@@ -121,6 +130,7 @@ Public Class PatientListTests
         Assert.Equal("P2BT11", seen("입력"))
         Assert.Equal("P2BT11,P2BT12", seen("전체"))
         Assert.Equal("P2BC01,P2BC02,P2BC03", seen("codes"))
+        Assert.Equal("환자별특정기호체크리스트(2025년 6월)", seen("title"))
     End Sub
 
     <Fact>
